@@ -1,0 +1,511 @@
+namespace AxVECAD_OCXLib;
+
+using Microsoft.Win32;
+using System.Diagnostics.CodeAnalysis;
+
+public partial class AxVecad : System.Windows.Forms.AxHost {
+	/// <summary>
+	/// Every wrapper in this class first checks that the control has been created and throws
+	/// InvalidActiveXStateException naming the member if it has not. Keep the check ahead of the
+	/// call so a form that touches the control before its handle exists gets a clear error.
+	/// </summary>
+	public virtual void SetViewCoefs(double zoomVal, double panHor, double panVer) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetViewCoefs", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		ocx.SetViewCoefs(zoomVal, panHor, panVer);
+	}
+	/// <summary>
+	/// The three values are passed by reference and filled in by the control. Whatever the caller
+	/// puts in them beforehand is passed through and may be overwritten.
+	/// </summary>
+	public virtual void GetViewCoefs(ref double pZoomVal, ref double pPanHor, ref double pPanVer) {
+		// Pass initialised variables, because C# ref arguments must be definitely assigned before
+		// the call.
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetViewCoefs", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		ocx.GetViewCoefs(ref pZoomVal, ref pPanHor, ref pPanVer);
+	}
+	/// <summary>
+	/// The result from the control is cast to bool before it is returned, so any failure is
+	/// reported through this flag and not through an exception from this wrapper. Only the
+	/// not-created check throws here.
+	/// </summary>
+	public virtual bool ConvertAcadFile(string szInFile, string szOutFile) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConvertAcadFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.ConvertAcadFile(szInFile, szOutFile);
+		return ret;
+	}
+	/// <summary>
+	/// The index picks which point of the dimension being built is set. The boolean result is the
+	/// control's answer, returned unchanged.
+	/// </summary>
+	public virtual bool AddDimPoint(int index, double x, double y, double z) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddDimPoint", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.AddDimPoint(index, x, y, z);
+		return ret;
+	}
+	/// <summary>
+	/// This returns the control's handle for the new dimension as an int. The Dim members below
+	/// take that same handle as hDim.
+	/// </summary>
+	public virtual int AddDim(int dimType) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddDim", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.AddDim(dimType);
+		return ret;
+	}
+	public virtual int DimGetType(int hDim) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DimGetType", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.DimGetType(hDim);
+		return ret;
+	}
+	public virtual int DimGetStyleID(int hDim) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DimGetStyleID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.DimGetStyleID(hDim);
+		return ret;
+	}
+	public virtual void DimPutStyleID(int hDim, int idStyle) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DimPutStyleID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.DimPutStyleID(hDim, idStyle);
+	}
+	/// <summary>
+	/// The string returned by the control is cast and handed back to the caller unchanged.
+	/// </summary>
+	public virtual string DimGetText(int hDim) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DimGetText", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		string ret = (string) ocx.DimGetText(hDim);
+		return ret;
+	}
+	public virtual void DimPutText(int hDim, string szText) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DimPutText", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.DimPutText(hDim, szText);
+	}
+	/// <summary>
+	/// The three coordinates are ref parameters written by the control for point index of dimension
+	/// hDim.
+	/// </summary>
+	public virtual void DimGetPoint(int hDim, int index, ref double pX, ref double pY, ref double pZ) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DimGetPoint", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.DimGetPoint(hDim, index, ref pX, ref pY, ref pZ);
+	}
+	public virtual void DimPutPoint(int hDim, int index, double x, double y, double z) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DimPutPoint", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.DimPutPoint(hDim, index, x, y, z);
+	}
+	/// <summary>
+	/// The numeric value is returned as the control computes it.
+	/// </summary>
+	public virtual double DimGetValue(int hDim) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DimGetValue", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		double ret = (double) ocx.DimGetValue(hDim);
+		return ret;
+	}
+	public virtual int AddLeader(string szText) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddLeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.AddLeader(szText);
+		return ret;
+	}
+	public virtual void PutFileName(string fileName) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PutFileName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PutFileName(fileName);
+	}
+	public virtual void PutLwDefault(int lweight) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PutLwDefault", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PutLwDefault(lweight);
+	}
+	public virtual void PutLwDisplay(int bDisplay) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PutLwDisplay", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PutLwDisplay(bDisplay);
+	}
+	public virtual void PutLwScale(int scale) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PutLwScale", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PutLwScale(scale);
+	}
+	public virtual void PutPaintMark(int bShow) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PutPaintMark", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PutPaintMark(bShow);
+	}
+	public virtual void PutReadOnly(int bReadOnly) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PutReadOnly", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PutReadOnly(bReadOnly);
+	}
+	/// <summary>
+	/// The bounds are given as left, bottom, right and top, the same order PrintPutRect uses. The
+	/// resolution is passed to the control unchanged. The bool result is the control's own success
+	/// flag.
+	/// </summary>
+	public virtual bool Rasterize(string fileName, double left, double bottom, double right, double top, double resolution) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Rasterize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.Rasterize(fileName, left, bottom, right, top, resolution);
+		return ret;
+	}
+	/// <summary>
+	/// This draws into the device context the caller passes in as an int handle. The window
+	/// rectangle is given in integer device units as left, bottom, width and height. The view
+	/// rectangle is given in drawing units in the same order. The control's own current view is not
+	/// used for this call.
+	/// </summary>
+	public virtual void SelDraw(int hDC, int winLef, int winBot, int winW, int winH, double viewLef, double viewBot, double viewW, double viewH, int idPage, int fillColor, int bordColor, double lwScale) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelDraw", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SelDraw(hDC, winLef, winBot, winW, winH, viewLef, viewBot, viewW, viewH, idPage, fillColor, bordColor, lwScale);
+	}
+	/// <summary>
+	/// This is one of several members that take 0 or non-zero int flags where a bool might be
+	/// expected. The values are forwarded as is, so callers pass ints here and below.
+	/// </summary>
+	public virtual int SelectByDist(double x, double y, double z, double dist, int bCross, int bSelect) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelectByDist", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.SelectByDist(x, y, z, dist, bCross, bSelect);
+		return ret;
+	}
+	/// <summary>
+	/// The polygon used for the selection is an existing entity, identified by the handle hEnt, not
+	/// a list of points.
+	/// </summary>
+	public virtual int SelectByPolygon(int hEnt, int bCross, int bSelect) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelectByPolygon", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.SelectByPolygon(hEnt, bCross, bSelect);
+		return ret;
+	}
+	public virtual int SelectByPolyline(int hEnt, int bSelect) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelectByPolyline", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.SelectByPolyline(hEnt, bSelect);
+		return ret;
+	}
+	public virtual void SelExplode() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelExplode", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SelExplode();
+	}
+	public virtual void SetLinetypesFile(string fileName) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetLinetypesFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SetLinetypesFile(fileName);
+	}
+	public virtual void SetMsgTitle(string title) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetMsgTitle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SetMsgTitle(title);
+	}
+	public virtual void SetString(int idStr, string text) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetString", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SetString(idStr, text);
+	}
+	public virtual void SHX2VCF() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SHX2VCF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SHX2VCF();
+	}
+	public virtual int SnapGetMode() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SnapGetMode", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.SnapGetMode();
+		return ret;
+	}
+	/// <summary>
+	/// This returns bool, but SnapPutOn takes an int flag. Read with this method and write with
+	/// that one.
+	/// </summary>
+	public virtual bool SnapGetOn() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SnapGetOn", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.SnapGetOn();
+		return ret;
+	}
+	public virtual void SnapPutMode(int mode) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SnapPutMode", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SnapPutMode(mode);
+	}
+	public virtual void SnapPutOn(int bOn) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SnapPutOn", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SnapPutOn(bOn);
+	}
+	public virtual double TStyleGetHeight(int hTStyle) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TStyleGetHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		double ret = (double) ocx.TStyleGetHeight(hTStyle);
+		return ret;
+	}
+	public virtual void TStylePutHeight(int hTStyle, double height) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TStylePutHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.TStylePutHeight(hTStyle, height);
+	}
+	public virtual void TTF2VCF() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TTF2VCF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.TTF2VCF();
+	}
+	/// <summary>
+	/// The int result from the control is returned without interpretation.
+	/// </summary>
+	public virtual int WndSetFocus() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("WndSetFocus", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.WndSetFocus();
+		return ret;
+	}
+	public virtual double XrefGetAngle(int hEnt) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("XrefGetAngle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		double ret = (double) ocx.XrefGetAngle(hEnt);
+		return ret;
+	}
+	public virtual string XrefGetFile(int hEnt) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("XrefGetFile", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		string ret = (string) ocx.XrefGetFile(hEnt);
+		return ret;
+	}
+	/// <summary>
+	/// These ref coordinates receive the insertion point of cross-reference hEnt from the control.
+	/// </summary>
+	public virtual void XrefGetPoint(int hEnt, ref double pX, ref double pY, ref double pZ) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("XrefGetPoint", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.XrefGetPoint(hEnt, ref pX, ref pY, ref pZ);
+	}
+	public virtual double XrefGetScale(int hEnt) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("XrefGetScale", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		double ret = (double) ocx.XrefGetScale(hEnt);
+		return ret;
+	}
+	/// <summary>
+	/// The X, Y and Z scale getters, together with XrefGetScale, each make a separate call to the
+	/// control, one per axis.
+	/// </summary>
+	public virtual double XrefGetScaleX(int hEnt) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("XrefGetScaleX", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		double ret = (double) ocx.XrefGetScaleX(hEnt);
+		return ret;
+	}
+	public virtual double XrefGetScaleY(int hEnt) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("XrefGetScaleY", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		double ret = (double) ocx.XrefGetScaleY(hEnt);
+		return ret;
+	}
+	public virtual double XrefGetScaleZ(int hEnt) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("XrefGetScaleZ", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		double ret = (double) ocx.XrefGetScaleZ(hEnt);
+		return ret;
+	}
+	public virtual void XrefPutAngle(int hEnt, double angle) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("XrefPutAngle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.XrefPutAngle(hEnt, angle);
+	}
+	public virtual void PolarPutDistOn(int bDist) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PolarPutDistOn", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PolarPutDistOn(bDist);
+	}
+	public virtual void PolarPutInc(int angle) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PolarPutInc", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PolarPutInc(angle);
+	}
+	public virtual void PolarPutOn(int bOn) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PolarPutOn", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PolarPutOn(bOn);
+	}
+	/// <summary>
+	/// The print getters return bool or int while the matching Put setters take int flags. Callers
+	/// convert between the two themselves.
+	/// </summary>
+	public virtual bool PrintGetColor() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.PrintGetColor();
+		return ret;
+	}
+	public virtual int PrintGetCopies() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetCopies", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.PrintGetCopies();
+		return ret;
+	}
+	/// <summary>
+	/// The two offsets are ref parameters filled in by the control.
+	/// </summary>
+	public virtual void PrintGetOffset(ref double pDeltaX, ref double pDeltaY) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetOffset", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintGetOffset(ref pDeltaX, ref pDeltaY);
+	}
+	public virtual int PrintGetOrient() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetOrient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.PrintGetOrient();
+		return ret;
+	}
+	/// <summary>
+	/// The rectangle comes back in the same left, bottom, right, top order that PrintPutRect takes.
+	/// </summary>
+	public virtual void PrintGetRect(ref double pLeft, ref double pBottom, ref double pRight, ref double pTop) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetRect", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintGetRect(ref pLeft, ref pBottom, ref pRight, ref pTop);
+	}
+	public virtual double PrintGetScale() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetScale", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		double ret = (double) ocx.PrintGetScale();
+		return ret;
+	}
+	public virtual bool PrintGetScaleLW() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetScaleLW", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.PrintGetScaleLW();
+		return ret;
+	}
+	public virtual int PrintGetStampColor() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetStampColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.PrintGetStampColor();
+		return ret;
+	}
+	public virtual int PrintGetStampPos() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetStampPos", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.PrintGetStampPos();
+		return ret;
+	}
+	public virtual double PrintGetStampSize() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetStampSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		double ret = (double) ocx.PrintGetStampSize();
+		return ret;
+	}
+	/// <summary>
+	/// The two stamp texts are read separately but are set together through PrintPutStampText.
+	/// </summary>
+	public virtual string PrintGetStampText1() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetStampText1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		string ret = (string) ocx.PrintGetStampText1();
+		return ret;
+	}
+	public virtual string PrintGetStampText2() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintGetStampText2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		string ret = (string) ocx.PrintGetStampText2();
+		return ret;
+	}
+	public virtual void PrintPutColor(int bColor) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPutColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintPutColor(bColor);
+	}
+	public virtual void PrintPutCopies(int ncopy) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPutCopies", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintPutCopies(ncopy);
+	}
+	public virtual void PrintPutOffset(double deltaX, double deltaY) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPutOffset", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintPutOffset(deltaX, deltaY);
+	}
+	public virtual void PrintPutOrient(int orient) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPutOrient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintPutOrient(orient);
+	}
+	public virtual void PrintPutRect(double left, double bottom, double right, double top) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPutRect", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintPutRect(left, bottom, right, top);
+	}
+	public virtual void PrintPutScale(double scale) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPutScale", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintPutScale(scale);
+	}
+	public virtual void PrintPutScaleLW(int bScaleLW) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPutScaleLW", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintPutScaleLW(bScaleLW);
+	}
+	public virtual void PrintPutStampColor(int color) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPutStampColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintPutStampColor(color);
+	}
+	public virtual void PrintPutStampPos(int pos) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPutStampPos", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintPutStampPos(pos);
+	}
+	public virtual void PrintPutStampSize(double textHeight) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPutStampSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintPutStampSize(textHeight);
+	}
+	/// <summary>
+	/// Both stamp lines are set in one call. To change only one line, read the other one first and
+	/// pass it back unchanged.
+	/// </summary>
+	public virtual void PrintPutStampText(string text1, string text2) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPutStampText", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PrintPutStampText(text1, text2);
+	}
+	public virtual string ProfileGetName() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ProfileGetName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		string ret = (string) ocx.ProfileGetName();
+		return ret;
+	}
+	/// <summary>
+	/// The bool result is the control's own flag, returned as is.
+	/// </summary>
+	public virtual bool ProfileSave(string name) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ProfileSave", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.ProfileSave(name);
+		return ret;
+	}
+	public virtual void Purge(int mode) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Purge", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.Purge(mode);
+	}
+	public virtual void PutDirty(int bDirty) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PutDirty", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PutDirty(bDirty);
+	}
+	public virtual void PutDrawOnlyCurLayer(int b) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PutDrawOnlyCurLayer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PutDrawOnlyCurLayer(b);
+	}
+	/// <summary>
+	/// This passes a reference to the caller's int together with a byte count. The control is
+	/// handed the address of that variable, not a copy of the value, so the caller must keep the
+	/// storage valid for the length of the call.
+	/// </summary>
+	public virtual void PutExData(ref int pData, int nBytes) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PutExData", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PutExData(ref pData, nBytes);
+	}
+	/// <summary>
+	/// The three coordinate arguments are filled in by the control for the vertex at iVer of the
+	/// entity hEnt. Their values on entry are passed through as well.
+	/// </summary>
+	public virtual void MlineGetVer(int hEnt, int iVer, ref double pX, ref double pY, ref double pZ) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MlineGetVer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.MlineGetVer(hEnt, iVer, ref pX, ref pY, ref pZ);
+	}
+	/// <summary>
+	/// The bool result is whatever the control reports for the insert at iVer.
+	/// </summary>
+	public virtual bool MlineInsertVer(int hEnt, int iVer) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MlineInsertVer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.MlineInsertVer(hEnt, iVer);
+		return ret;
+	}
+	public virtual void MlinePutClosed(int hEnt, int bClosed) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MlinePutClosed", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.MlinePutClosed(hEnt, bClosed);
+	}
+	public virtual void MlinePutJust(int hEnt, int just) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MlinePutJust", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.MlinePutJust(hEnt, just);
+	}
+	/// <summary>
+	/// This sets the vertex count. Vertex indexes used by MlineGetVer, MlinePutVer and
+	/// MlineInsertVer refer to the vertices of the same entity.
+	/// </summary>
+	public virtual void MlinePutNumVers(int hEnt, int nVers) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MlinePutNumVers", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.MlinePutNumVers(hEnt, nVers);
+	}
+	public virtual void MlinePutScale(int hEnt, double scale) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MlinePutScale", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.MlinePutScale(hEnt, scale);
+	}
+	public virtual void MlinePutVer(int hEnt, int iVer, double x, double y, double z) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MlinePutVer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.MlinePutVer(hEnt, iVer, x, y, z);
+	}
+	public virtual void MlinePutZ1(int hEnt, double z) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MlinePutZ1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.MlinePutZ1(hEnt, z);
+	}
+	/// <summary>
+	/// Page members take the page handle hPage. Orientation and size are ints passed to and from
+	/// the control without conversion.
+	/// </summary>
+	public virtual int PageGetOrient(int hPage) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PageGetOrient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.PageGetOrient(hPage);
+		return ret;
+	}
+	public virtual int PageGetSize(int hPage) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PageGetSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.PageGetSize(hPage);
+		return ret;
+	}
+	public virtual void PagePutOrient(int hPage, int orient) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PagePutOrient", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PagePutOrient(hPage, orient);
+	}
+	public virtual void PagePutSize(int hPage, int size) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PagePutSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.PagePutSize(hPage, size);
+	}
+}

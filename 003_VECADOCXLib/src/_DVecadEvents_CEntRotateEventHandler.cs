@@ -1,0 +1,10 @@
+using System.Runtime.InteropServices;
+
+namespace VECAD_OCXLib
+{
+    /// <summary>
+    /// The signature must match CEntRotate in the events interface.
+    /// </summary>
+    [ComVisible(false)]
+    public delegate void _DVecadEvents_CEntRotateEventHandler(int hEnt, double x0, double y0, double z0, double Angle, int Plane);
+}

@@ -1,0 +1,10 @@
+using System.Runtime.InteropServices;
+
+namespace VECAD_OCXLib
+{
+    /// <summary>
+    /// The signature must match EntChange in the events interface.
+    /// </summary>
+    [ComVisible(false)]
+    public delegate void _DVecadEvents_EntChangeEventHandler(int hEnt);
+}

@@ -1,0 +1,11 @@
+using System;
+using System.Runtime.InteropServices;
+
+namespace VECAD_OCXLib
+{
+    /// <summary>
+    /// The signature must match MouseDown in the events interface.
+    /// </summary>
+    [ComVisible(false)]
+    public delegate void _DVecadEvents_MouseDownEventHandler(int Button, int Flags, int Xwin, int Ywin, double Xdwg, double Ydwg, double Zdwg);
+}
