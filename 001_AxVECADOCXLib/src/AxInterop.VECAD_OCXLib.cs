@@ -6,7 +6,7 @@ namespace AxVECAD_OCXLib
     using System.Windows.Forms;
 
     [DefaultEvent("RegenEvent"), AxHost.ClsidAttribute("{2DE52D6E-FBD2-43BD-82C7-11C099216131}"), DesignTimeVisible(true)]
-    public partial class AxVecad : AxHost
+    public partial class AxVecad : VecadStub.VecadHost
     {
         /// <summary>
         /// Holds the running control's dispatch interface. While it is null every forwarding method
@@ -24,7 +24,7 @@ namespace AxVECAD_OCXLib
         /// Connection point cookie for the event sink. Tearing it down ends delivery of the
         /// control's events to this wrapper.
         /// </summary>
-        private AxHost.ConnectionPointCookie cookie;
+        private VecadStub.VecadHost.ConnectionPointCookie cookie;
         private _DVecadEvents_CCmdLBUpEventHandler CCmdLBUpEvent;
         private _DVecadEvents_CCmdRBDownEventHandler CCmdRBDownEvent;
         private _DVecadEvents_CCmdMouseMoveEventHandler CCmdMouseMoveEvent;
@@ -89,7 +89,7 @@ namespace AxVECAD_OCXLib
         {
             // Lets AxHost show the control's About box through AboutBox below. That call throws
             // while the control is not active, in the same way as every other forwarded method.
-            this.SetAboutBoxDelegate(new System.Windows.Forms.AxHost.AboutBoxDelegate(this.AboutBox));
+            this.SetAboutBoxDelegate(new VecadStub.VecadHost.AboutBoxDelegate(this.AboutBox));
         }
 
         /// <summary>

@@ -3,7 +3,7 @@ namespace AxVECAD_OCXLib;
 using Microsoft.Win32;
 using System.Diagnostics.CodeAnalysis;
 
-public partial class AxVecad : System.Windows.Forms.AxHost {
+public partial class AxVecad : VecadStub.VecadHost {
 	/// <summary>
 	/// Every wrapper in this class first checks that the control has been created and throws
 	/// InvalidActiveXStateException naming the member if it has not. Keep the check ahead of the
@@ -507,5 +507,170 @@ public partial class AxVecad : System.Windows.Forms.AxHost {
 	public virtual void PagePutSize(int hPage, int size) {
 		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PagePutSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 		 ocx.PagePutSize(hPage, size);
+	}
+	public virtual int AddCircle(double x, double y, double z, double radius) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddCircle", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.AddCircle(x, y, z, radius);
+		return ret;
+	}
+	public virtual int AddLayer(string szName, int color, int lweight, int ltype) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddLayer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.AddLayer(szName, color, lweight, ltype);
+		return ret;
+	}
+	public virtual int AddLine(double x1, double y1, double z1, double x2, double y2, double z2) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.AddLine(x1, y1, z1, x2, y2, z2);
+		return ret;
+	}
+	public virtual int AddPolygon(int color, int bFilled) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddPolygon", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.AddPolygon(color, bFilled);
+		return ret;
+	}
+	public virtual int AddRectFill(double x, double y, double z, double width, double height, int color, int bFilled) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddRectFill", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.AddRectFill(x, y, z, width, height, color, bFilled);
+		return ret;
+	}
+	public virtual int AddText(string szText, double x, double y, double angle) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddText", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.AddText(szText, x, y, angle);
+		return ret;
+	}
+	public virtual void AddVertex(double x, double y, double z) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddVertex", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.AddVertex(x, y, z);
+	}
+	public virtual void ClearVertices() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ClearVertices", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.ClearVertices();
+	}
+	public virtual int CountLayers() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CountLayers", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.CountLayers();
+		return ret;
+	}
+	public virtual void EntityErase(int hEnt, int bErase) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EntityErase", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.EntityErase(hEnt, bErase);
+	}
+	public virtual int EntityGetType(int hEnt) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EntityGetType", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.EntityGetType(hEnt);
+		return ret;
+	}
+	public virtual void EntityPutFilled(int hEnt, int bFilled) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EntityPutFilled", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.EntityPutFilled(hEnt, bFilled);
+	}
+	public virtual void Execute(int command) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Execute", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.Execute(command);
+	}
+	public virtual bool FileOpen(string szFileName) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FileOpen", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.FileOpen(szFileName);
+		return ret;
+	}
+	public virtual bool FileSaveAs(string szFileName) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FileSaveAs", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.FileSaveAs(szFileName);
+		return ret;
+	}
+	public virtual bool GetDirty() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetDirty", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.GetDirty();
+		return ret;
+	}
+	public virtual int GetEntityByCursor() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetEntityByCursor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.GetEntityByCursor();
+		return ret;
+	}
+	public virtual int GetFirstLayer() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetFirstLayer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.GetFirstLayer();
+		return ret;
+	}
+	public virtual int GetLayerByName(string szName) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetLayerByName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.GetLayerByName(szName);
+		return ret;
+	}
+	public virtual int GetNextLayer(int hLayer) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetNextLayer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.GetNextLayer(hLayer);
+		return ret;
+	}
+	public virtual int LayerCountEntities(int hLayer) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LayerCountEntities", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.LayerCountEntities(hLayer);
+		return ret;
+	}
+	public virtual void LayerPutLock(int hLayer, int bLock) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LayerPutLock", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.LayerPutLock(hLayer, bLock);
+	}
+	public virtual void LineGetPoint1(int hEnt, ref double pX, ref double pY, ref double pZ) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LineGetPoint1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.LineGetPoint1(hEnt, ref pX, ref pY, ref pZ);
+	}
+	public virtual void LineGetPoint2(int hEnt, ref double pX, ref double pY, ref double pZ) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LineGetPoint2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.LineGetPoint2(hEnt, ref pX, ref pY, ref pZ);
+	}
+	public virtual void MenuClear(int iWhat) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MenuClear", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.MenuClear(iWhat);
+	}
+	public virtual bool Registration(int code) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Registration", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		bool ret = (bool) ocx.Registration(code);
+		return ret;
+	}
+	public virtual void SelClear() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelClear", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SelClear();
+	}
+	public virtual int SelCount() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelCount", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.SelCount();
+		return ret;
+	}
+	public virtual void SelErase() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelErase", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SelErase();
+	}
+	public virtual int SelectByLayer(int bSelect) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelectByLayer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.SelectByLayer(bSelect);
+		return ret;
+	}
+	public virtual void SelectEntity(int hEnt, bool bSelect) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelectEntity", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SelectEntity(hEnt, bSelect);
+	}
+	public virtual int SetCurLayer(int hLayer) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetCurLayer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.SetCurLayer(hLayer);
+		return ret;
+	}
+	public virtual int SetCurLayerByName(string szName) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetCurLayerByName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		int ret = (int) ocx.SetCurLayerByName(szName);
+		return ret;
+	}
+	public virtual void SetReturnInt(int value) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetReturnInt", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SetReturnInt(value);
+	}
+	public virtual void SetTextHeight(double height) {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetTextHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.SetTextHeight(height);
+	}
+	public virtual void Update() {
+		if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Update", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+		 ocx.Update();
 	}
 }

@@ -2,7 +2,7 @@ namespace AxVECAD_OCXLib
 {
     using System.Windows.Forms;
     
-    public partial class AxVecad : AxHost
+    public partial class AxVecad : VecadStub.VecadHost
     {
 
         /// <summary>
