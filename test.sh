@@ -5,15 +5,18 @@ set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build MITAREL.slnx -c Release -nologo -v q
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+# The program keeps its trial in the registry: the tests get a registry of their own.
+export MONO_REGISTRY_PATH=$(mktemp -d)
 status=0
 passed=0
 failed=0
 for proj in tests/*/*proj; do
   [ -e "$proj" ] || continue
   name=$(basename "${proj%.*}")
-  dll=$(dirname "$proj")/bin/Release/net48/$name.dll
+  bin=$(dirname "$proj")/bin/Release/net48
   out=$(mktemp)
-  MONO_IOMAP=all mono "$runner" "$dll" -parallel none | tee "$out" || status=1
+  # Without shadow copies the program finds its files in the tests' folder, beside it.
+  MONO_IOMAP=all mono "$runner" "$bin/$name.dll" -parallel none -noshadow | tee "$out" || status=1
   read -r total errors fails < <(sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/\1 \2 \3/p' "$out" | tail -1)
   passed=$((passed + ${total:-0} - ${errors:-0} - ${fails:-0}))
   failed=$((failed + ${errors:-0} + ${fails:-0}))

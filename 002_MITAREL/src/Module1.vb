@@ -101,6 +101,16 @@ Module Module1
     Public y_dat() As Double
     Public y_hold() As Double
 
+    ' Filled by BuildUsingDXF's two loaders: layer handles, then the z values and end points
+    ' of the lines, indexed from 1.
+    Public DrawLayer() As Integer
+    Public GCode1() As Double
+    Public GCode2() As Double
+    Public XEnd1() As Double
+    Public YEnd1() As Double
+    Public XEnd2() As Double
+    Public YEnd2() As Double
+
     Sub DisplayOperatingSystemInformation()
         Dim WindowsInformation As GetWindowsInfo = New GetWindowsInfo()
         MessageBox.Show("Computer Name = " & WindowsInformation.ComputerName & vbCrLf & _
