@@ -34,6 +34,13 @@ Public Class Program
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Clicks a button or menu item as a user would, also on a window that is hidden.</summary>
+    Public Shared Sub Click(ByVal target As Object)
+        Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        target.GetType().GetMethod("OnClick", Flags, Nothing, New Type() {GetType(EventArgs)}, Nothing).Invoke(target, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>The program folder, where the program keeps its settings and default files.</summary>
     Public Shared ReadOnly Property Folder As String
         Get
