@@ -24,40 +24,29 @@ Public NotInheritable Class Dialogs
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
             Select Case open.GetType().Name
                 Case "MessageBoxForm"
-                    If open.Visible Then
+                    If open.Visible AndAlso open.DialogResult = DialogResult.None Then
                         Messages.Add(CStr(Field(open, "msgbox_text")))
                         open.DialogResult = If(Answers.Count > 0, CType(Answers.Dequeue(), DialogResult), DialogResult.OK)
                     End If
                 Case "DialogForm"
-                    Dim dialog As Object = Field(open, "owner")
-                    Dim path As String = If(Answers.Count > 0, CStr(Answers.Dequeue()), Nothing)
-                    If path Is Nothing Then
-                        Run(dialog, "OnClickCancelButton")
-                    Else
-                        CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = path
-                        Run(dialog, "OnClickOpenSaveButton")
+                    ' The file name is given to the dialog and its window closed, as its own
+                    ' buttons would, without the checks and questions of Mono's file view.
+                    If open.Visible AndAlso open.DialogResult = DialogResult.None Then
+                        Dim path As String = If(Answers.Count > 0, CStr(Answers.Dequeue()), Nothing)
+                        If path IsNot Nothing Then CType(Field(open, "owner"), FileDialog).FileName = path
+                        open.DialogResult = If(path Is Nothing, DialogResult.Cancel, DialogResult.OK)
                     End If
             End Select
         Next
     End Sub
 
-    Private Shared Function Member(ByVal owner As Object, ByVal name As String, ByVal find As Func(Of Type, MemberInfo)) As MemberInfo
+    Private Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
         Dim type As Type = owner.GetType()
-        Do While find(type) Is Nothing
+        Do While type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) Is Nothing
             type = type.BaseType
         Loop
-        Return find(type)
+        Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
     End Function
-
-    Private Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
-        Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-        Return CType(Member(owner, name, Function(t) t.GetField(name, Flags)), FieldInfo).GetValue(owner)
-    End Function
-
-    Private Shared Sub Run(ByVal owner As Object, ByVal name As String)
-        Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-        CType(Member(owner, name, Function(t) t.GetMethod(name, Flags)), MethodInfo).Invoke(owner, New Object() {owner, EventArgs.Empty})
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Poll.Stop()

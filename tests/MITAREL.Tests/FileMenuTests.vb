@@ -55,7 +55,7 @@ Public Class FileMenuTests
         Return generated
     End Function
 
-    <Fact(Skip:="Hangs under Mono: the file dialog answers the chosen path with a message box of its own, which the Dialogs helper, busy in that click, leaves unanswered; to be looked into")>
+    <Fact>
     Public Sub SaveCopiesTheDefaultFilesToTheChosenNames()
         SaveWing()
         Assert.Equal(File.ReadAllText(DefaultFile("default.fw1")), File.ReadAllText(Path.Combine(Folder, "wing.fw1")))
@@ -67,7 +67,7 @@ Public Class FileMenuTests
         Assert.Equal(2, Directory.GetFiles(Folder).Length)
     End Sub
 
-    <Fact(Skip:="Hangs under Mono: a message box that the save file dialog opens from its Save button is left unanswered; to be looked into")>
+    <Fact>
     Public Sub LoadReadsASavedProfileAndItsGcode()
         Dim generated = SaveWing()
         Using New Dialogs()
@@ -94,7 +94,7 @@ Public Class FileMenuTests
         Assert.Equal("G01 X8.000000 A3.000000", Listing()(3).TrimEnd())
     End Sub
 
-    <Fact(Skip:="Hangs under Mono: the file dialog answers the chosen path with a message box of its own, which the Dialogs helper, busy in that click, leaves unanswered; to be looked into")>
+    <Fact>
     Public Sub LoadOfAProfileThatIsNeitherDxfNorDatIsRefused()
         BuildUsingDxfTests.OpenAndReset()
         Dim bad = Path.Combine(Folder, "bad.fw1")
@@ -116,7 +116,7 @@ Public Class FileMenuTests
         End Using
     End Sub
 
-    <Fact(Skip:="Hangs under Mono: a message box that the save file dialog opens from its Save button is left unanswered; to be looked into")>
+    <Fact>
     Public Sub CloseClearsTheGcodeWindow()
         SaveWing()
         Using New Dialogs(Path.Combine(Folder, "wing.fw1"), Path.Combine(Folder, "wing.tap"))
