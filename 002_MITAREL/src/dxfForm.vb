@@ -26,10 +26,11 @@ vError:
     End Sub
 
     ''' <summary>
-    ''' Runs on every activation; OpenDXFFile and BuildDAT are cleared once they are dealt with, so
-    ''' a file is opened only once.
+    ''' frmMain sets OpenDXFFile or BuildDAT and then calls Show, also when this form is open
+    ''' already; each is cleared once it is dealt with, so a file is opened only once.
     ''' </summary>
-    Private Sub dxfForm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Public Shadows Sub Show()
+        MyBase.Show()
         On Error GoTo vError
         If BuildDAT Then
             BuildDAT = False
