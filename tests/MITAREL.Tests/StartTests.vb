@@ -39,4 +39,39 @@ Public Class RegisterTests
         End Using
         Assert.Null(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Cad", "value1", Nothing))
     End Sub
+
+    <Fact>
+    Public Sub SystemInformationShowsThisMachine()
+        Using answers As New Dialogs()
+            Program.Click(Program.Register.Label8)
+            Assert.Contains("Computer Name = " & Environment.MachineName & vbCrLf, answers.Messages.Single())
+            Assert.Matches("Physical Memory = [1-9][0-9]*\r\n", answers.Messages.Single())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DaysCountFromTheInstallDayAndContinueStopsAfterThirtyOrOnABackDatedClock()
+        Const Key As String = "HKEY_CURRENT_USER\Cad"
+        Dim installed As String = Microsoft.Win32.Registry.GetValue(Key, "value2", Nothing)
+        Dim register = Program.Register
+        Try
+            For Each check In {Tuple.Create(-12, "18", True, ""), Tuple.Create(-30, "0", True, ""),
+                               Tuple.Create(-31, "0", False, "trial has expired"), Tuple.Create(1, "31", False, "back dated")}
+                Microsoft.Win32.Registry.SetValue(Key, "value2", CStr(Val(installed) + check.Item1))
+                register.Form_Active = False
+                Using answers As New Dialogs()
+                    GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(register, {EventArgs.Empty})
+                    Assert.Equal(check.Item2, register.Days.Text)
+                    Assert.Equal(check.Item3, register.Button2.Enabled)
+                    Assert.Contains(check.Item4, String.Join("", answers.Messages))
+                End Using
+                Assert.False(MyProject.Forms.frmMain.MenuStrip1.Enabled)
+            Next
+        Finally
+            Microsoft.Win32.Registry.SetValue(Key, "value2", installed)
+            register.Button2.Enabled = True
+            register.Hide()
+            MyProject.Forms.frmMain.MenuStrip1.Enabled = True
+        End Try
+    End Sub
 End Class
