@@ -14,9 +14,9 @@ Public Class DxfToolsTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' Closing lets the window go before the next test shows a new one.
-        Form.Close()
-        Program.WaitFor(Function() True)
+        ' The window stays open, empty: Mono cannot close an MDI child safely under the tests.
+        Form.Vecad1.Purge(0)
+        Form.Text = "Check Cutting Path"
         Directory.Delete(Temp, True)
     End Sub
 

@@ -1,0 +1,62 @@
+Imports MITAREL.My
+Imports MITAREL.Module1
+
+<Collection("Program")>
+Public Class WindowTests
+    Private ReadOnly Program As Program
+
+    Public Sub New(ByVal program As Program)
+        Me.Program = program
+    End Sub
+
+    <Fact>
+    Public Sub NotesKeepTheirTextAcrossARestart()
+        Dim saved As String = Path.Combine(Program.Folder, "notes.txt")
+        Dim kept As String = If(File.Exists(saved), File.ReadAllText(saved), Nothing)
+        Try
+            Program.Click(MyProject.Forms.frmMain.CreateNotesToolStripMenuItem)
+            MyProject.Forms.Notes.NotesText.Text = "Foam block 600 x 200"
+            Program.Click(MyProject.Forms.Notes.SaveNotes)
+            ' The program ends: its windows go without closing.
+            MyProject.Forms.Notes.Dispose()
+            Program.Click(MyProject.Forms.frmMain.CreateNotesToolStripMenuItem)
+            Assert.Equal("Foam block 600 x 200", MyProject.Forms.Notes.NotesText.Text)
+            MyProject.Forms.Notes.Dispose()
+        Finally
+            If kept Is Nothing Then File.Delete(saved) Else File.WriteAllText(saved, kept)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheVersion()
+        Program.Click(MyProject.Forms.frmMain.AboutToolStripMenuItem1)
+        Dim about = MyProject.Forms.frmAbout
+        Assert.True(about.Visible)
+        Assert.Equal(CurrentVersion, about.LabelVersion.Text)
+        Assert.Matches("^Version [0-9]+\.[0-9]+\.[0-9]+\.[0-9]+$", CurrentVersion)
+        Program.Click(about.OKButton)
+        Assert.True(about.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub CascadeAndTileArrangeTheWindows()
+        Dim main = MyProject.Forms.frmMain
+        Program.Click(main.CreateNotesToolStripMenuItem)
+        Program.Click(main.EdToolStripMenuItem)
+        Dim a As Form = MyProject.Forms.Notes, b As Form = MyProject.Forms.Setup
+        Try
+            Program.Click(main.CascadeToolStripMenuItem)
+            Assert.NotEqual(a.Left, b.Left)
+            Assert.Equal(a.Left - b.Left, a.Top - b.Top)
+            Program.Click(main.TileVerticalToolStripMenuItem)
+            Assert.Equal(a.Top, b.Top)
+            Assert.Equal(a.Width, Math.Abs(a.Left - b.Left))
+            Program.Click(main.TileHorizontalToolStripMenuItem)
+            Assert.Equal(a.Left, b.Left)
+            Assert.Equal(a.Height, Math.Abs(a.Top - b.Top))
+        Finally
+            a.Dispose()
+            b.Hide()
+        End Try
+    End Sub
+End Class
