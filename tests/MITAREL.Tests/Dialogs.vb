@@ -3,8 +3,8 @@ Imports System.Reflection
 ''' <summary>
 ''' Answers the message boxes and file dialogs that a job opens, in the order given, and keeps the
 ''' text of every message box, so that no test leaves a dialog waiting. An answer is a
-''' DialogResult for a message box (OK when none is left), or a path for a file dialog (Nothing,
-''' or none left, cancels it).
+''' DialogResult for a message box (OK when none is left or the next answer is not one), or a path
+''' for a file dialog or the text for an input box (Nothing, or none left, cancels it).
 ''' </summary>
 Public NotInheritable Class Dialogs
     Implements IDisposable
@@ -26,7 +26,7 @@ Public NotInheritable Class Dialogs
                 Case "MessageBoxForm"
                     If open.Visible Then
                         Messages.Add(CStr(Field(open, "msgbox_text")))
-                        open.DialogResult = If(Answers.Count > 0, CType(Answers.Dequeue(), DialogResult), DialogResult.OK)
+                        open.DialogResult = If(Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is DialogResult, CType(Answers.Dequeue(), DialogResult), DialogResult.OK)
                     End If
                 Case "DialogForm"
                     Dim dialog As Object = Field(open, "owner")
@@ -34,8 +34,18 @@ Public NotInheritable Class Dialogs
                     If path Is Nothing Then
                         Run(dialog, "OnClickCancelButton")
                     Else
+                        ' Into the file's folder first: a remembered folder that is gone makes Open refuse.
+                        Dim view As Object = Field(dialog, "mwfFileView")
+                        view.GetType().GetMethod("ChangeDirectory", New Type() {GetType(Object), GetType(String)}).Invoke(view, New Object() {Nothing, IO.Path.GetDirectoryName(IO.Path.GetFullPath(path))})
                         CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = path
                         Run(dialog, "OnClickOpenSaveButton")
+                    End If
+                Case "Form"
+                    ' Mono's InputBox: a plain modal form with a text box; Nothing cancels it.
+                    If open.Visible AndAlso open.Modal Then
+                        Dim text As String = If(Answers.Count > 0, CStr(Answers.Dequeue()), Nothing)
+                        If text IsNot Nothing Then open.Controls.OfType(Of TextBox)().First().Text = text
+                        open.DialogResult = If(text Is Nothing, DialogResult.Cancel, DialogResult.OK)
                     End If
             End Select
         Next
