@@ -3,8 +3,8 @@ Imports System.Reflection
 ''' <summary>
 ''' Answers the message boxes and file dialogs that a job opens, in the order given, and keeps the
 ''' text of every message box, so that no test leaves a dialog waiting. An answer is a
-''' DialogResult for a message box (OK when none is left), or a path for a file dialog (Nothing,
-''' or none left, cancels it).
+''' DialogResult for a message box (OK when none is left or the next answer is not one), or a path
+''' for a file dialog or the text for an input box (Nothing, or none left, cancels it).
 ''' </summary>
 Public NotInheritable Class Dialogs
     Implements IDisposable
@@ -22,19 +22,23 @@ Public NotInheritable Class Dialogs
 
     Private Sub Poll_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Poll.Tick
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not open.Visible OrElse open.DialogResult <> DialogResult.None Then Continue For
             Select Case open.GetType().Name
                 Case "MessageBoxForm"
-                    If open.Visible AndAlso open.DialogResult = DialogResult.None Then
-                        Messages.Add(CStr(Field(open, "msgbox_text")))
-                        open.DialogResult = If(Answers.Count > 0, CType(Answers.Dequeue(), DialogResult), DialogResult.OK)
-                    End If
+                    Messages.Add(CStr(Field(open, "msgbox_text")))
+                    open.DialogResult = If(Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is DialogResult, CType(Answers.Dequeue(), DialogResult), DialogResult.OK)
                 Case "DialogForm"
                     ' The file name is given to the dialog and its window closed, as its own
                     ' buttons would, without the checks and questions of Mono's file view.
-                    If open.Visible AndAlso open.DialogResult = DialogResult.None Then
-                        Dim path As String = If(Answers.Count > 0, CStr(Answers.Dequeue()), Nothing)
-                        If path IsNot Nothing Then CType(Field(open, "owner"), FileDialog).FileName = path
-                        open.DialogResult = If(path Is Nothing, DialogResult.Cancel, DialogResult.OK)
+                    Dim path As String = If(Answers.Count > 0, CStr(Answers.Dequeue()), Nothing)
+                    If path IsNot Nothing Then CType(Field(open, "owner"), FileDialog).FileName = path
+                    open.DialogResult = If(path Is Nothing, DialogResult.Cancel, DialogResult.OK)
+                Case "Form"
+                    ' Mono's InputBox: a plain modal form with a text box; Nothing cancels it.
+                    If open.Modal Then
+                        Dim text As String = If(Answers.Count > 0, CStr(Answers.Dequeue()), Nothing)
+                        If text IsNot Nothing Then open.Controls.OfType(Of TextBox)().First().Text = text
+                        open.DialogResult = If(text Is Nothing, DialogResult.Cancel, DialogResult.OK)
                     End If
             End Select
         Next
