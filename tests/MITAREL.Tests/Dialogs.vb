@@ -12,6 +12,8 @@ Public NotInheritable Class Dialogs
     Private ReadOnly Answers As New Queue(Of Object)
     Private WithEvents Poll As New Timer With {.Interval = 20}
     Public ReadOnly Messages As New List(Of String)
+    ' Windows answered while they are still on screen; a dialog shown again is answered again.
+    Private ReadOnly Answered As New HashSet(Of Form)
 
     Public Sub New(ParamArray answers() As Object)
         For Each answer In answers
@@ -22,7 +24,13 @@ Public NotInheritable Class Dialogs
 
     Private Sub Poll_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Poll.Tick
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not open.Visible OrElse open.DialogResult <> DialogResult.None Then Continue For
+            If Not open.Visible OrElse Not Answered.Add(open) Then Continue For
+            Dim forget As EventHandler = Nothing
+            forget = Sub(s, a)
+                         Answered.Remove(open)
+                         RemoveHandler open.VisibleChanged, forget
+                     End Sub
+            AddHandler open.VisibleChanged, forget
             Select Case open.GetType().Name
                 Case "MessageBoxForm"
                     Messages.Add(CStr(Field(open, "msgbox_text")))
