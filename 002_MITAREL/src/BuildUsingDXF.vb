@@ -763,11 +763,9 @@ PROC_ERR:
         Gcode_listbox.Items.Add("G17" & " G49" & " G54" & " G80" & " G90" & " G94 " & Units_Value & " " & Kerf_Value)
 
         ' "#.0#" keeps one or two decimals and drops a leading zero: 7 gives "F7.0", 7.25 gives
-        ' "F7.25", 0.5 gives "F.5". Start_Speed is the text read from settings.txt: Format of a
-        ' String returns the pattern itself ("F#.0#"), so the number is formatted, with '.'.
-        Dim Feed As String = "F" & Val(Start_Speed).ToString("#.0#", System.Globalization.CultureInfo.InvariantCulture)
-        PrintLine(1, Feed)
-        Gcode_listbox.Items.Add(Feed)
+        ' "F7.25", 0.5 gives "F.5".
+        PrintLine(1, "F" & Format(Val(Start_Speed), "#.0#"))
+        Gcode_listbox.Items.Add("F" & Format(Val(Start_Speed), "#.0#"))
 
         Gcode_String = ""
         Gcode_String = "G01" & " "
