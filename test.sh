@@ -15,8 +15,9 @@ for proj in tests/*/*proj; do
   name=$(basename "${proj%.*}")
   bin=$(dirname "$proj")/bin/Release/net48
   out=$(mktemp)
-  # Without shadow copies the program finds its files in the tests' folder, beside it.
-  MONO_IOMAP=all mono "$runner" "$bin/$name.dll" -parallel none -noshadow | tee "$out" || status=1
+  # Without shadow copies the program finds its files in the tests' folder, beside it; a test
+  # left waiting on a window ends the run after twenty minutes.
+  MONO_IOMAP=all timeout 1200 mono "$runner" "$bin/$name.dll" -parallel none -noshadow | tee "$out" || status=1
   read -r total errors fails < <(sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/\1 \2 \3/p' "$out" | tail -1)
   passed=$((passed + ${total:-0} - ${errors:-0} - ${fails:-0}))
   failed=$((failed + ${errors:-0} + ${fails:-0}))
