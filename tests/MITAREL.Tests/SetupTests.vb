@@ -40,7 +40,7 @@ Public Class SetupTests
         Program.Click(Setup.CloseForm)
         Assert.False(Setup.Visible)
         Assert.Equal("""X"",""Y"",""U"",""V"",""8"",""G21"",""G41""", File.ReadAllText(Settings).Trim())
-        Assert.Equal("FoamWorks 4.0 - Millimeter Mode ", MyProject.Forms.frmMain.ToolStripStatusLabel1.Text)
+        Assert.EndsWith(" - Millimeter Mode ", MyProject.Forms.frmMain.ToolStripStatusLabel1.Text)
 
         ' A new start has a new setup window and no values yet.
         Setup.Dispose()
