@@ -136,6 +136,7 @@ public sealed class Drawing {
 	}
 
 	public void SetReturnInt(int value) {
+		VECAD_OCXLib.CadApi.CadSetReturnInt(value);
 	}
 
 	public int WndSetFocus() => view.Focus() ? 1 : 0;
@@ -269,14 +270,13 @@ public sealed class Drawing {
 
 	public bool EntityGetSelected(int hEnt) => Get(hEnt)?.Selected ?? false;
 
-	public void LineGetPoint1(int hEnt, ref double pX, ref double pY, ref double pZ) {
-		Entity e = Get(hEnt);
-		if (e?.Kind == Kind.Line) (pX, pY, pZ) = (e.Pts[0].X, e.Pts[0].Y, e.Pts[0].Z);
-	}
+	public void LineGetPoint1(int hEnt, ref double pX, ref double pY, ref double pZ) => LinePoint(hEnt, 0, ref pX, ref pY, ref pZ);
 
-	public void LineGetPoint2(int hEnt, ref double pX, ref double pY, ref double pZ) {
+	public void LineGetPoint2(int hEnt, ref double pX, ref double pY, ref double pZ) => LinePoint(hEnt, 1, ref pX, ref pY, ref pZ);
+
+	private void LinePoint(int hEnt, int index, ref double pX, ref double pY, ref double pZ) {
 		Entity e = Get(hEnt);
-		if (e?.Kind == Kind.Line) (pX, pY, pZ) = (e.Pts[1].X, e.Pts[1].Y, e.Pts[1].Z);
+		if (e?.Kind == Kind.Line) (pX, pY, pZ) = (e.Pts[index].X, e.Pts[index].Y, e.Pts[index].Z);
 	}
 
 	// ---- selection ----
@@ -382,10 +382,9 @@ public sealed class Drawing {
 		double minU = double.MaxValue, minV = double.MaxValue, maxU = double.MinValue, maxV = double.MinValue;
 		foreach (Entity e in Visible) {
 			double r = e.Kind == Kind.Circle ? e.Radius : 0;
+			double w = TextWidth(e), h = e.Kind == Kind.Text ? e.Height : 0;
 			foreach (P3 p in e.Pts) {
 				(double u, double v) = Project(p);
-				double w = e.Kind == Kind.Text ? e.Height * 0.7 * (e.Text ?? "").Length : 0;
-				double h = e.Kind == Kind.Text ? e.Height : 0;
 				minU = Math.Min(minU, u - r); maxU = Math.Max(maxU, u + r + w);
 				minV = Math.Min(minV, v - r); maxV = Math.Max(maxV, v + r + h);
 			}
@@ -399,6 +398,9 @@ public sealed class Drawing {
 		originX = size.Width / 2.0 - (minU + maxU) / 2 * scale;
 		originY = size.Height / 2.0 + (minV + maxV) / 2 * scale;
 	}
+
+	/// <summary>A text's width in drawing units, estimated from its height; 0 for other entities.</summary>
+	private static double TextWidth(Entity e) => e.Kind == Kind.Text ? e.Height * 0.7 * (e.Text ?? "").Length : 0;
 
 	internal void SetCursor(int x, int y) {
 		cursorX = x;
@@ -434,7 +436,7 @@ public sealed class Drawing {
 				return e.Filled && d < r ? 0 : Math.Abs(d - r);
 			}
 			case Kind.Text: {
-				double w = e.Height * scale * 0.7 * (e.Text ?? "").Length, h = e.Height * scale;
+				double w = TextWidth(e) * scale, h = e.Height * scale;
 				bool inside = c.X >= pts[0].X && c.X <= pts[0].X + w && c.Y <= pts[0].Y && c.Y >= pts[0].Y - h;
 				return inside ? 0 : double.MaxValue;
 			}
