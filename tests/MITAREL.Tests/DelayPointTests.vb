@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports MITAREL.My
 
 ''' <summary>
@@ -55,27 +54,11 @@ Public Class DelayPointTests
     ''' </summary>
     Private Shared Sub ShowDelayWindow(ByVal loaded As Func(Of Boolean))
         Program.Click(Build.AddDelay)
-        Dim until = Date.Now.AddSeconds(3)
-        Do Until loaded() OrElse Date.Now > until
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
+        Program.WaitFor(loaded, 3)
         If Not loaded() AndAlso Delay.Visible AndAlso Form.ActiveForm Is Delay Then
-            GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Delay, New Object() {EventArgs.Empty})
+            Program.Raise(Delay, "OnActivated", EventArgs.Empty)
         End If
-        Settle()
-    End Sub
-
-    Private Shared Sub Settle()
-        Dim until = Date.Now.AddMilliseconds(300)
-        Do While Date.Now < until
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-    End Sub
-
-    Private Shared Sub Raise(ByVal target As Control, ByVal name As String, ByVal e As MouseEventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {e})
+        Program.WaitFor(Function() False, 0.3)
     End Sub
 
     ''' <summary>
@@ -87,13 +70,13 @@ Public Class DelayPointTests
         Dim handler As AxVECAD_OCXLib._DVecadEvents_MouseUpEventHandler =
             Sub(s, e) seen.Add(New Double() {e.xwin, e.ywin, e.xdwg, e.ydwg})
         AddHandler vecad.MouseUpEvent, handler
-        Raise(vecad, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-        Raise(vecad, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 100, 100, 0))
+        Program.Raise(vecad, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Program.Raise(vecad, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 100, 100, 0))
         RemoveHandler vecad.MouseUpEvent, handler
         Dim scale = 100 / (seen(1)(2) - seen(0)(2))
         Dim wx = CInt((x - seen(0)(2)) * scale)
         Dim wy = CInt((seen(0)(3) - y) * scale)
-        Raise(vecad, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, wx, wy, 0))
+        Program.Raise(vecad, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, wx, wy, 0))
         Application.DoEvents()
     End Sub
 

@@ -24,9 +24,9 @@ Public Class Program
         WaitFor(Function() MyProject.Forms.frmMain.Visible)
     End Sub
 
-    ''' <summary>Lets the program handle its messages until the condition holds, for at most ten seconds.</summary>
-    Public Shared Sub WaitFor(ByVal condition As Func(Of Boolean))
-        Dim until As Date = Date.Now.AddSeconds(10)
+    ''' <summary>Lets the program handle its messages until the condition holds, for at most the given seconds.</summary>
+    Public Shared Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 10)
+        Dim until As Date = Date.Now.AddSeconds(seconds)
         Do Until condition() OrElse Date.Now > until
             Application.DoEvents()
             Threading.Thread.Sleep(10)
@@ -36,9 +36,14 @@ Public Class Program
 
     ''' <summary>Clicks a button or menu item as a user would, also on a window that is hidden.</summary>
     Public Shared Sub Click(ByVal target As Object)
-        Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-        target.GetType().GetMethod("OnClick", Flags, Nothing, New Type() {GetType(EventArgs)}, Nothing).Invoke(target, New Object() {EventArgs.Empty})
+        Raise(target, "OnClick", EventArgs.Empty)
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>Raises an event of a control or menu item through its protected On method, such as OnMouseUp.</summary>
+    Public Shared Sub Raise(ByVal target As Object, ByVal name As String, ByVal e As EventArgs)
+        Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        target.GetType().GetMethod(name, Flags, Nothing, New Type() {e.GetType()}, Nothing).Invoke(target, New Object() {e})
     End Sub
 
     ''' <summary>The program folder, where the program keeps its settings and default files.</summary>

@@ -60,7 +60,7 @@ Public Class RegisterTests
                 Microsoft.Win32.Registry.SetValue(Key, "value2", CStr(Val(installed) + check.Item1))
                 register.Form_Active = False
                 Using answers As New Dialogs()
-                    GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(register, {EventArgs.Empty})
+                    Program.Raise(register, "OnActivated", EventArgs.Empty)
                     Assert.Equal(check.Item2, register.Days.Text)
                     Assert.Equal(check.Item3, register.Button2.Enabled)
                     Assert.Contains(check.Item4, String.Join("", answers.Messages))
