@@ -7,6 +7,8 @@ dotnet build MITAREL.slnx -c Release -nologo -v q
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 # The program keeps its trial in the registry: the tests get a registry of their own.
 export MONO_REGISTRY_PATH=$(mktemp -d)
+# The forms are laid out for Microsoft Sans Serif's metrics: fonts.conf maps it to Liberation Sans.
+export FONTCONFIG_FILE=$PWD/fonts.conf
 status=0
 passed=0
 failed=0
