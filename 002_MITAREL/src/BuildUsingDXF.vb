@@ -137,16 +137,11 @@ PROC_ERR:
     End Sub
 
 
-    Private Sub BuildUsingDXF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
-        On Error GoTo PROC_ERR
+    Public Sub New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+        ' The window opens inside frmMain as an MDI child.
         Me.MdiParent = frmMain
-        Exit Sub
-
-PROC_ERR:
-        MsgBox("Error encountered, Error Number " & CStr(Err.Number) & ", " & Err.Description & _
-               Chr(13).ToString & "BuildProfileDXF, Load")
-
     End Sub
 
     Private Sub BuildUsingDXF_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize

@@ -4,9 +4,15 @@
 ''' </summary>
 Public Class Notes
 
+    Public Sub New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+        ' The window opens inside frmMain as an MDI child.
+        Me.MdiParent = frmMain
+    End Sub
+
     Private Sub Notes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error GoTo vError
-        Me.MdiParent = frmMain
         If IO.File.Exists(My.Application.Info.DirectoryPath & "\notes.txt") Then
             NotesText.Text = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\notes.txt")
         End If

@@ -8,9 +8,15 @@ Public Class dxfForm
     ' The DXF file the drawing is saved back to. A DAT drawing is saved beside its DAT file.
     Dim DXFFileName As String = Nothing
 
+    Public Sub New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+        ' The window opens inside frmMain as an MDI child.
+        Me.MdiParent = frmMain
+    End Sub
+
     Private Sub dxfForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error GoTo vError
-        Me.MdiParent = frmMain
         Vecad1.LoadColors("white")
         Vecad1.SetParam(3, 0)
         Vecad1.SetParam(1, -1)

@@ -48,12 +48,11 @@ vError:
         MessageBox.Show("Error encountered, Error Number " & Err.Number & ", " & Err.Description & Chr(13) & "Simulate G-code, Activate", Application.ProductName)
     End Sub
 
-    Private Sub frmSimulate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        On Error GoTo vError
+    Public Sub New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+        ' The window opens inside frmMain as an MDI child.
         Me.MdiParent = frmMain
-        Exit Sub
-vError:
-        MessageBox.Show("Error encountered, Error Number " & Err.Number & ", " & Err.Description & Chr(13) & "Simulate G-code, Load", Application.ProductName)
     End Sub
 
 

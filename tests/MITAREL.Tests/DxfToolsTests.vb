@@ -14,9 +14,7 @@ Public Class DxfToolsTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' The window stays open, empty: Mono cannot close an MDI child safely under the tests.
-        Form.Vecad1.Purge(0)
-        Form.Text = "Check Cutting Path"
+        Form.Close()
         Directory.Delete(Temp, True)
     End Sub
 

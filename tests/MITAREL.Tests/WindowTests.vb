@@ -28,6 +28,31 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub WindowsClosedByTheirTitleBarLeaveTheProgramRunningAndOpenAgain()
+        Dim main = MyProject.Forms.frmMain
+        Dim notes As String = Path.Combine(Program.Folder, "notes.txt")
+        Dim kept As Boolean = File.Exists(notes)
+        Using New Dialogs(Program.Data("x1y1.dxf"), Program.Data("x1y1.dxf"))
+            For Each item In {main.CreateNotesToolStripMenuItem, main.GcodeFromDXFToolStripMenuItem, main.LoadGcodeToolStripMenuItem, main.DXFDrawingToolStripMenuItem}
+                Dim before As Form = Nothing
+                For Each time In {1, 2}
+                    Program.Click(item)
+                    Program.WaitFor(Function() main.ActiveMdiChild IsNot Nothing AndAlso main.ActiveMdiChild IsNot before)
+                    Dim window As Form = main.ActiveMdiChild
+                    Assert.True(window.Visible, item.Text)
+                    ' The title bar's X closes the window; repaints follow in the message loop.
+                    window.Close()
+                    Program.WaitFor(Function() False, 0.5)
+                    Assert.True(window.IsDisposed, item.Text)
+                    Assert.True(main.Visible AndAlso Not main.IsDisposed, item.Text)
+                    before = window
+                Next
+            Next
+        End Using
+        If Not kept Then File.Delete(notes)
+    End Sub
+
+    <Fact>
     Public Sub AboutShowsTheVersion()
         Program.Click(MyProject.Forms.frmMain.AboutToolStripMenuItem1)
         Dim about = MyProject.Forms.frmAbout
