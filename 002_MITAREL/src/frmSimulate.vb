@@ -150,6 +150,13 @@ vError:
             ' inside the fifth piece, where only its first letter is tested.
             Column_array = Gcode_string(nRow).ToString().Split(Column, 5)
             Column_array_length = Column_array.Length
+            ' Each row starts from the previous row's position, so a G01 keeps the axes it omits
+            ' and a row of another kind keeps the wire where it is. Row 0 is all zero, making the
+            ' origin the start point.
+            X1(nRow) = X1(nRow - 1)
+            Y1(nRow) = Y1(nRow - 1)
+            X2(nRow) = X2(nRow - 1)
+            Y2(nRow) = Y2(nRow - 1)
             If Microsoft.VisualBasic.Left(Column_array(0), 1) = "F" Then
                 ' Right drops the leading letter and Val reads the number, so "F12.5" gives 12.5
                 ' and a non-numeric value gives 0.
@@ -158,14 +165,6 @@ vError:
 
                 Select Case Column_array(0)
                     Case Is = "G01"
-                        ' Each G01 row starts from the previous row's position so that omitted
-                        ' axes keep their value. Rows of other kinds stay at zero, so a G01 after
-                        ' them carries zeros forward. Row 0 is all zero, making the origin the
-                        ' start point.
-                        X1(nRow) = X1(nRow - 1)
-                        Y1(nRow) = Y1(nRow - 1)
-                        X2(nRow) = X2(nRow - 1)
-                        Y2(nRow) = Y2(nRow - 1)
                         For PositionE = 1 To Column_array_length - 1
                             If Microsoft.VisualBasic.Left(Column_array(PositionE), 1) = "X" Then
                                 X1(nRow) = Val(Microsoft.VisualBasic.Right(Column_array(PositionE), Column_array(PositionE).Length - 1))
@@ -250,7 +249,8 @@ vError:
 
             If Microsoft.VisualBasic.Left(Gcode_string(nRow), 2) = "G0" Then
                 ' The left wire end is drawn in the y = 0 plane and the right end in the y = Span
-                ' plane. Each is a chain from the origin through every row starting with G0.
+                ' plane. Each is a chain from the origin through every row starting with G0; a G04
+                ' row keeps the position, so its lines have no length.
                 Vecad1.AddLine(VectorX1, 0, VectorY1, X1(nRow), 0, Y1(nRow))
                 VectorX1 = X1(nRow)
                 VectorY1 = Y1(nRow)

@@ -104,6 +104,26 @@ Public Class SimulateTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RowsAfterADelayGoOnFromWhereTheWireStands()
+        Open()
+        Using New Dialogs(Program.Data("delay.tap"), "4")
+            Program.Click(Sim.btnLoadGcode)
+            ' The left wire end's chain as (X, Z) at y = 0: the G04 row does not move, and the G01
+            ' after it keeps X at 8 while Y rises to 4.
+            Dim ends As New List(Of Double)
+            Dim line As Integer = Sim.Vecad1.GetFirstEntity()
+            Do While line <> 0
+                Dim x, y, z As Double
+                Sim.Vecad1.LineGetPoint2(line, x, y, z)
+                If y = 0 Then ends.AddRange({x, z})
+                line = Sim.Vecad1.GetNextEntity(line)
+            Loop
+            Assert.Equal({8.0, 0, 8, 0, 8, 4, 0, 4}, ends)
+            Program.Click(Sim.btnDone)
+        End Using
+    End Sub
+
     Private Shared Function Picture(ByVal control As Control) As String
         Using bitmap As New Bitmap(control.Width, control.Height)
             control.DrawToBitmap(bitmap, New Rectangle(0, 0, control.Width, control.Height))
