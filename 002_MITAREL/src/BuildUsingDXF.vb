@@ -150,12 +150,15 @@ PROC_ERR:
         'Frame does not resize with the modification of the VECAD applet.
 
 
-        Me.Top = 6
-        Me.Left = 6
         ' The form is pinned at (6,6) and sized from frmMain. Example: frmMain 800 high gives a
         ' form 688 high, a tab strip 519 high (688 - 169), and Frame2 at top 537 with height 115.
-        Me.Height = frmMain.Height - 6 - 6 - 100
-        Me.Width = frmMain.Width - 6 - 6
+        ' A maximized form keeps the size it is given, or each new size would raise Resize again.
+        If Me.WindowState <> FormWindowState.Maximized Then
+            Me.Top = 6
+            Me.Left = 6
+            Me.Height = frmMain.Height - 6 - 6 - 100
+            Me.Width = frmMain.Width - 6 - 6
+        End If
 
         Frame1.Top = 12
         Frame1.Left = 12

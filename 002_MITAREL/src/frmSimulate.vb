@@ -58,10 +58,13 @@ vError:
 
     Private Sub frmSimulate_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         On Error Resume Next
-        ' Setting Height and Width here raises Resize again. Sizes follow frmMain: an 800-high
-        ' main form gives a 688-high form and a 640-high GroupBox1.
-        Me.Height = frmMain.Height - 6 - 6 - 100
-        Me.Width = frmMain.Width - 6 - 6
+        ' Setting Height and Width here raises Resize again, so a maximized form keeps the size it
+        ' is given. Sizes follow frmMain: an 800-high main form gives a 688-high form and a
+        ' 640-high GroupBox1.
+        If Me.WindowState <> FormWindowState.Maximized Then
+            Me.Height = frmMain.Height - 6 - 6 - 100
+            Me.Width = frmMain.Width - 6 - 6
+        End If
         GroupBox1.Top = 12
         GroupBox1.Left = 12
         GroupBox1.Height = Me.Height - 48

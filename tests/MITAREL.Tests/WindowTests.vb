@@ -53,6 +53,26 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub WindowsThatSizeThemselvesCanBeMaximizedAndRestored()
+        Dim main = MyProject.Forms.frmMain
+        Program.Click(main.GcodeFromDXFToolStripMenuItem)
+        Program.Click(main.LoadGcodeToolStripMenuItem)
+        For Each window As Form In {MyProject.Forms.BuildUsingDXF, MyProject.Forms.frmSimulate}
+            Program.WaitFor(Function() window.Visible)
+            Dim normal As Drawing.Rectangle = window.Bounds
+            ' As the title bar's maximize and restore buttons do, on the window they activate.
+            window.Activate()
+            window.WindowState = FormWindowState.Maximized
+            Program.WaitFor(Function() False, 0.3)
+            Assert.True(window.Visible AndAlso window.Width > normal.Width, window.Text)
+            window.WindowState = FormWindowState.Normal
+            Program.WaitFor(Function() False, 0.3)
+            Assert.Equal(normal, window.Bounds)
+            window.Hide()
+        Next
+    End Sub
+
+    <Fact>
     Public Sub AboutShowsTheVersion()
         Program.Click(MyProject.Forms.frmMain.AboutToolStripMenuItem1)
         Dim about = MyProject.Forms.frmAbout
