@@ -3,7 +3,8 @@ Imports System.Reflection
 ''' <summary>
 ''' Answers the message boxes and file dialogs that a job opens, in the order given, and keeps the
 ''' text of every message box, so that no test leaves a dialog waiting. An answer is a
-''' DialogResult for a message box (OK when none is left or the next answer is not one), or a path
+''' DialogResult for a message box, or a Func(Of DialogResult) called while the box is shown (OK
+''' when none is left or the next answer is neither), or a path
 ''' for a file dialog or the text for an input box (Nothing, or none left, cancels it).
 ''' </summary>
 Public NotInheritable Class Dialogs
@@ -34,12 +35,21 @@ Public NotInheritable Class Dialogs
             Select Case open.GetType().Name
                 Case "MessageBoxForm"
                     Messages.Add(CStr(Field(open, "msgbox_text")))
-                    open.DialogResult = If(Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is DialogResult, CType(Answers.Dequeue(), DialogResult), DialogResult.OK)
+                    If Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is Func(Of DialogResult) Then
+                        open.DialogResult = CType(Answers.Dequeue(), Func(Of DialogResult))()
+                    Else
+                        open.DialogResult = If(Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is DialogResult, CType(Answers.Dequeue(), DialogResult), DialogResult.OK)
+                    End If
                 Case "DialogForm"
                     ' The file name is given to the dialog and its window closed, as its own
-                    ' buttons would, without the checks and questions of Mono's file view.
+                    ' buttons would, without the checks and questions of Mono's file view. As its
+                    ' OK button does, CleanupOnClose first tells it that this close is no cancel.
                     Dim path As String = If(Answers.Count > 0, CStr(Answers.Dequeue()), Nothing)
-                    If path IsNot Nothing Then CType(Field(open, "owner"), FileDialog).FileName = path
+                    Dim dialog As FileDialog = CType(Field(open, "owner"), FileDialog)
+                    If path IsNot Nothing Then
+                        dialog.FileName = path
+                        GetType(FileDialog).GetMethod("CleanupOnClose", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dialog, Nothing)
+                    End If
                     open.DialogResult = If(path Is Nothing, DialogResult.Cancel, DialogResult.OK)
                 Case "Form"
                     ' Mono's InputBox: a plain modal form with a text box; Nothing cancels it.
