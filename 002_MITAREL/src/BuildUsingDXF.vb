@@ -648,6 +648,13 @@ PROC_ERR:
         Count_Vecad1 = Vecad1.LayerCountEntities(ZeroLayer1)
         Count_Vecad2 = Vecad2.LayerCountEntities(ZeroLayer2)
 
+        ' Each G-code row pairs one X1/Y1 line with one X2/Y2 line, so unequal files build nothing.
+        If Count_Vecad1 <> Count_Vecad2 Then
+            MessageBox.Show("DXF files must have an equal number of " & Chr(13).ToString & _
+                            "steps.  Modifiy your DXF files and then reload.", Application.ProductName)
+            Exit Sub
+        End If
+
         ReDim hEnt1(CInt(Count_Vecad1 + 5))
         ReDim hEnt2(CInt(Count_Vecad2 + 5))
         ReDim x1_step(CInt(Count_Vecad1 + 5))
@@ -967,7 +974,8 @@ PROC_ERR:
         dlg2.Title = "Save G-code file"
         dlg2.Filter = "G-code (*.tap)|*.tap|All (*.*)|*.*"
         dlg2.FilterIndex = 1
-        dlg2.ShowDialog()
+        ' FileName is filled in above, so a cancelled dialog is told by its result.
+        If dlg2.ShowDialog() = DialogResult.Cancel Then dlg2.FileName = ""
         If Len(dlg2.FileName) = 0 Then
             Exit Sub
         End If
