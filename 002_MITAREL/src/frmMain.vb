@@ -165,6 +165,7 @@ ErrorHandler:
         TotalFileEntries = 0
         Dim Finished As Boolean = False
 
+        On Error GoTo ErrorHandler
         MouseBusy()
 
         With Me.OpenFileDialog1
@@ -278,7 +279,8 @@ ErrorHandler:
             .Title = "Open G-code file"
             .Filter = "G-code (*.tap)|*.tap|All (*.*)|*.*"
             .FilterIndex = 1
-            .ShowDialog()
+            ' FileName is filled in above, so a cancelled dialog is told by its result.
+            If .ShowDialog() = DialogResult.Cancel Then .FileName = ""
 
             If Len(.FileName) = 0 Then
                 MouseNormal()
@@ -308,6 +310,13 @@ ErrorHandler:
         FileClose()
 
         MouseNormal()
+
+        Exit Sub
+ErrorHandler:
+        ' A short or malformed profile fails in Input; its file is closed so the next load can open it.
+        FileClose()
+        MouseNormal()
+        MessageBox.Show("Error encountered, Error Number " & Err.Number & ", " & Err.Description + Chr(13) & "Module Main, Open Profile", Application.ProductName)
 
     End Sub
 
@@ -345,7 +354,7 @@ ErrorHandler:
             .Title = "Save G-code file"
             .Filter = "G-code (*.tap)|*.tap|All (*.*)|*.*"
             .FilterIndex = 1
-            .ShowDialog()
+            If .ShowDialog() = DialogResult.Cancel Then .FileName = ""
 
             If Len(.FileName) = 0 Then Exit Sub
 

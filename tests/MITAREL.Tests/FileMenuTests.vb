@@ -92,11 +92,24 @@ Public Class FileMenuTests
         Assert.Equal(4, Build.Vecad2.LayerCountEntities(Build.Vecad2.GetFirstLayer()))
         Assert.Equal(generated.Select(Function(l) l.TrimEnd()).ToArray(), Listing().Select(Function(l) l.TrimEnd()).ToArray())
         Assert.Equal("G01 X8.000000 A3.000000", Listing()(3).TrimEnd())
+        ' Cancelling the G-code dialog, which offers the profile's name, opens no file.
+        Using answers As New Dialogs(Path.Combine(Folder, "wing.fw1"), Nothing)
+            Program.Click(Main.LoadProfileGcodeToolStripMenuItem)
+            Assert.Equal({"No G-code file selected "}, answers.Messages)
+        End Using
     End Sub
 
     <Fact>
     Public Sub LoadOfAProfileThatIsNeitherDxfNorDatIsRefused()
         BuildUsingDxfTests.OpenAndReset()
+        ' A profile that ends early gives the error message and leaves its file closed, so the
+        ' load below can open file number 1 again.
+        Dim truncated = Path.Combine(Folder, "truncated.fw1")
+        File.WriteAllText(truncated, """dxf"",""a.dxf""" & vbCrLf)
+        Using answers As New Dialogs(truncated)
+            Program.Click(Main.LoadProfileGcodeToolStripMenuItem)
+            Assert.Contains("Module Main, Open Profile", answers.Messages.Single())
+        End Using
         Dim bad = Path.Combine(Folder, "bad.fw1")
         File.WriteAllText(bad, """svg"",""a.dxf"",""b.dxf"",""1"",""1"",""1"",""1"",""0"",""0"",0" & vbCrLf)
         Using answers As New Dialogs(bad)
