@@ -16,11 +16,13 @@ Public Class frmSimulate
     Dim Span As Double
 
     ''' <summary>
-    ''' Runs on every activation, not only once, so the control setup, TimerStep and speed reset
-    ''' repeat whenever the form regains focus.
+    ''' Runs on every activation while no G-code is loaded, so the control setup, TimerStep and
+    ''' speed reset repeat whenever the empty form regains focus.
     ''' </summary>
     Private Sub frmSimulate_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         On Error GoTo vError
+        ' A loaded G-code keeps its drawing and its place in the simulation.
+        If Counter > 0 Then Exit Sub
         Application.DoEvents()
         MouseBusy()
         Application.DoEvents()
@@ -232,6 +234,7 @@ vError:
 
         Exit Sub
 vError:
+        FileClose()
         MessageBox.Show("Error encountered, Error Number " & Err.Number & ", " & Err.Description & Chr(13) & "Load G-code Listing ", Application.ProductName)
     End Sub
     Private Sub LoadVecad1()
@@ -466,7 +469,10 @@ vError:
                 Vecad1.AddLine(X1(TimerStep), 0, Y1(TimerStep), X2(TimerStep), Span, Y2(TimerStep))
             End If
             If Microsoft.VisualBasic.Left(Gcode_string(TimerStep), 3) = "G04" Then
+                ' The timer waits while the message is shown, so no row passes unseen behind it.
+                Timer1.Stop()
                 MsgBox("Delay Point Found. Click OK to continue Simulation ", , "Delay Point Found")
+                Timer1.Start()
             End If
         Else
             Timer1.Stop()

@@ -28,13 +28,22 @@ Public Class SimulateTests
     <Fact>
     Public Sub LoadedTapIsListedDrawnAndStartDrawsTheWireStepByStep()
         Open()
-        Using answers As New Dialogs(Program.Data("square.tap"), "4")
+        ' The delay point's message is answered after noting whether the simulation runs on behind it.
+        Dim runsBehindMessage As Boolean = True
+        Dim noteTimer As Func(Of DialogResult) = Function()
+                                                     runsBehindMessage = Sim.Timer1.Enabled
+                                                     Return DialogResult.OK
+                                                 End Function
+        Using answers As New Dialogs(Program.Data("square.tap"), "4", noteTimer)
             Program.Click(Sim.btnLoadGcode)
             Assert.Equal(9, Sim.Gcode_listbox.Items.Count)
             Assert.Equal("G17 G49 G54 G80 G90 G94 G20 G40", Sim.Gcode_listbox.Items(1))
             Assert.EndsWith("square.tap", Sim.Text)
             Assert.Empty(answers.Messages)
             ' Both wire ends are chained through the five rows that start with G0.
+            Assert.Equal(10, Count("0"))
+            ' The window regaining focus keeps the loaded drawing.
+            Program.Raise(Sim, "OnActivated", EventArgs.Empty)
             Assert.Equal(10, Count("0"))
             Sim.TrackBar1.Value = 10
             Assert.Equal(100, Sim.Timer1.Interval)
@@ -44,6 +53,7 @@ Public Class SimulateTests
             Assert.Equal(5, Count("Simulate"))
             Assert.Equal(8, Sim.Gcode_listbox.SelectedIndex)
             Assert.Equal({"Delay Point Found. Click OK to continue Simulation "}, answers.Messages)
+            Assert.False(runsBehindMessage)
             Program.Click(Sim.btnDone)
         End Using
         Assert.False(Sim.Visible)
