@@ -253,9 +253,9 @@ ErrHandler:
             axisY = XAxis_value + (0.041666666666666664 * XAxis_value)
             Vecad1.SetCurLayerByName("Cutter")
             Vecad1.Purge(2)
-            ' In millimetres the tower width scales with the axis: 1200 gives 50. Inches use a
-            ' fixed 2.
-            Vecad1.AddRectFill(-2.0, 0.0, 0.0, (0.041666666666666664 * Xaxis.Text), XAxis_value, 5, -1)
+            ' In millimetres the tower width scales with the axis: 1200 gives 50, from -50 to 0.
+            ' Inches use a fixed 2.
+            Vecad1.AddRectFill(-(0.041666666666666664 * Xaxis.Text), 0.0, 0.0, (0.041666666666666664 * Xaxis.Text), XAxis_value, 5, -1)
             Vecad1.AddRectFill(Distance_value, 0.0, 0.0, (0.041666666666666664 * Xaxis.Text), XAxis_value, 5, -1)
             Vecad1.AddText("X1 Axis", -2.0, axisY, 0)
             Vecad1.AddText("X2 Axis", Distance_value, axisY, 0)
@@ -266,6 +266,8 @@ ErrHandler:
         End If
         Exit Sub
 ErrHandler:
+        ' A short defaults file stops in Input: file number 1 is closed for the next activation.
+        FileClose()
         MessageBox.Show("Error encountered, Error Number " & CStr(Err.Number) & ", " & Err.Description & Chr(13).ToString & "Tapered Calculator, Activate", Application.ProductName)
 	End Sub
 	
@@ -488,7 +490,7 @@ ErrHandler:
         TextXValue = Distance.Text + 3
         TextYvalue = Xaxis.Text
         Vecad1.AddText(CalculatedX1_value, 1.0, TowerOffset + (CalculatedX1_value / 2), 0.0)
-        Vecad1.AddText(CalculatedX2_value, Distance_value - 8, TowerOffset + BackSubX + (CalculatedX2_value / 2), 0.0)
+        Vecad1.AddText(CalculatedX2_value, Distance_value - 8, TowerOffset - BackSubX + (CalculatedX2_value / 2), 0.0)
         
         ' Let the user know what units of measure are being used
         If Units_Value = "G20" Then

@@ -117,6 +117,19 @@ Public Class TaperTests
                 Assert.Equal("X Axis Length (mm)", Calc.Label1.Text)
                 Assert.Equal(2, answers.Messages.Count)
             End Using
+            ' A file that ends early gives the error message; made whole while the message is
+            ' shown, it is read at the next activation.
+            Dim mend As Func(Of DialogResult) = Function()
+                                                    IO.File.WriteAllText(file, """70"",""80""" & vbCrLf)
+                                                    Return DialogResult.OK
+                                                End Function
+            Using answers As New Dialogs(mend)
+                IO.File.WriteAllText(file, """60""" & vbCrLf)
+                Program.Click(Calc.Command1)
+                Program.Click(Calc.Command1)
+                Assert.Contains("Tapered Calculator, Activate", answers.Messages.Single())
+                Assert.Equal("70", Calc.Xaxis.Text)
+            End Using
         Finally
             IO.File.WriteAllText(file, saved)
             MITAREL.Module1.Units_Value = units
