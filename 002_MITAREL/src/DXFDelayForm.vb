@@ -42,6 +42,9 @@ Partial Public Class DXFDelayForm
 	
 	Dim Close_flag As Boolean = False
 	
+	' Set once the window is filled for this showing; CloseForm clears it as it hides the window.
+	Dim Form_Active As Boolean = False
+	
 	
 	
 	Private Sub OpenLeftProfile()
@@ -127,11 +130,15 @@ DoError:
 	Private Sub DXFDelayForm_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 		On Error GoTo DoError
 		
+		' Later activations of the same showing keep the view and the picked segments.
+		If Form_Active Then Exit Sub
+		Form_Active = True
+		
 		Application.DoEvents()
 		
 		Me.Text = "Add Delay Points - " & BuildUsingDXF.X1Y1Filename.Text
 		
-		' The left profile is reloaded on every activation. This drops any highlight, so
+		' The left profile is reloaded each time the window is shown. This drops any highlight, so
 		' DrawSelected below restores it.
 		Call OpenLeftProfile()
 		
@@ -206,12 +213,17 @@ DoError:
 		' value.
 		If List1.Items.Count = 0 Then
 			frmMain.ToolStripStatusLabel2.Text = "Active Delay Points: 0"
+			Form_Active = False
 			Me.Hide()
 			
 			Exit Sub
 		End If
 		
 		Dim i As Integer
+		
+		' Non-numeric text raises an error here and jumps to DoError, before the points are
+		' stored. The form then stays open and the list and the saved points are kept.
+		DelayPauseValue = CDbl(DelayDXFPauseValue.Text)
 		
 		Dim response As DialogResult = MessageBox.Show("Save Delay Points? ", "Save Delay Points", MessageBoxButtons.YesNo)
 		
@@ -232,10 +244,6 @@ DoError:
 			DelayCount = 0
 		End If
 		
-		' Non-numeric text raises an error here and jumps to DoError. The form then stays open and
-		' the list is kept.
-		DelayPauseValue = CDbl(DelayDXFPauseValue.Text)
-		
 		Vecad1.SelectByLayer(1)
 		Vecad1.SelErase()
 		
@@ -250,11 +258,13 @@ DoError:
 		' The list is cleared so the next activation reloads it from DelayValue.
 		List1.Items.Clear()
 		
+		Form_Active = False
 		Me.Hide()
 		
 		Exit Sub
 		
 DoError: MessageBox.Show("Error encountered, Error Number " & Err.Number & ", " & Err.Description & vbCr & "DXF Delay Module, Close Module", Application.ProductName)
+		MouseNormal()
 		
 	End Sub
 	
@@ -536,9 +546,9 @@ DoError:
 	
 	Private Sub ClearSelectedDelayPointsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearSelectedDelayPointsToolStripMenuItem.Click
         On Error Resume Next
-        ' With no row selected the index is -1. The errors that follow are skipped by On Error
-        ' Resume Next.
+        ' With no row selected the index is -1 and nothing is cleared.
         Dim s As Long = List1.SelectedIndex
+        If s < 0 Then Exit Sub
         DelayNumber = Val(Mid(List1.Items.Item(CInt(s)).ToString, 10))
 
         Vecad1.SelectEntity(CInt(hEnt_all(DelayNumber)), False)
