@@ -2671,11 +2671,24 @@ namespace VECAD_OCXLib
 		}
 
 		/// <summary>
-		/// Only suppresses finalization. Advised helpers and the connection point are left as they
-		/// are; each subscription ends through its remove method.
+		/// Ends the subscriptions that are still advised: every helper is unadvised and the
+		/// connection point released, as the last remove does, then finalization is suppressed.
 		/// </summary>
 		public void Dispose()
 		{
+			lock (this)
+			{
+				if (this.m_ConnectionPoint != null)
+				{
+					foreach (_DVecadEvents_SinkHelper aEventSinkHelper in this.m_aEventSinkHelpers)
+					{
+						this.m_ConnectionPoint.Unadvise(aEventSinkHelper.m_dwCookie);
+					}
+					Marshal.ReleaseComObject(this.m_ConnectionPoint);
+					this.m_ConnectionPoint = null;
+					this.m_aEventSinkHelpers = null;
+				}
+			}
 			GC.SuppressFinalize(this);
 		}
 	}
