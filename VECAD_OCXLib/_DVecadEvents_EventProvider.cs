@@ -1,4 +1,3 @@
-using Microsoft.Win32;
 using System;
 using System.Collections;
 using System.Runtime.InteropServices;
@@ -34,15 +33,14 @@ namespace VECAD_OCXLib
 		/// </summary>
 		private void Init()
 		{
-			System.Runtime.InteropServices.ComTypes.IConnectionPoint aPoint = null;
-			// The event interface ID as raw bytes in the byte-array order Guid expects. The lookup
-			// below is keyed on it.
-			Guid tmp_EventGUID = new Guid(new Byte[] {0xf7, 0xf2, 0xc7, 0x3d, 0x3e,
-				0xa0,0xed, 0x48, 0x98, 0xea, 0x00, 0xd1,0xca, 0x66, 0x54, 0x9e});
+			System.Runtime.InteropServices.ComTypes.IConnectionPoint aPoint;
+			// The event interface ID, as its Guid attribute declares it. The lookup below is keyed
+			// on it.
+			Guid eventInterfaceId = typeof(_DVecadEvents).GUID;
 			// This call returns no HRESULT here; a failing lookup surfaces as an exception.
 			// m_ConnectionPoint then stays null and the next add tries again.
-			m_ConnectionPointContainer.FindConnectionPoint(ref tmp_EventGUID, out aPoint);
-			m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)aPoint;
+			m_ConnectionPointContainer.FindConnectionPoint(ref eventInterfaceId, out aPoint);
+			m_ConnectionPoint = aPoint;
 			// Init runs only while m_ConnectionPoint is null, and then the list is either null or
 			// holds no helpers, so replacing it here drops no registered helper.
 			this.m_aEventSinkHelpers = new ArrayList();
