@@ -885,9 +885,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TextGetBoxWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            // The cast to double is explicit even though the result is used as a double. It makes
-            // the wrapper's return type double whatever numeric type the interface returns.
-            return (double) this.ocx.TextGetBoxWidth(hEnt);
+            return this.ocx.TextGetBoxWidth(hEnt);
         }
 
         /// <summary>
@@ -943,16 +941,13 @@ namespace AxVECAD_OCXLib
             this.ocx.PutPointSize(size);
         }
 
-        /// <summary>
-        /// The cast has the same purpose as in TextGetBoxWidth: it fixes the return type as double.
-        /// </summary>
         public virtual double GetPointSize()
         {
             if (this.ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetPointSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return (double) this.ocx.GetPointSize();
+            return this.ocx.GetPointSize();
         }
 
         /// <summary>

@@ -28,8 +28,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AddAttrib", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.AddAttrib(szTag, szDefValue, x, y, z);
-            return pRetVal;
+            return this.ocx.AddAttrib(szTag, szDefValue, x, y, z);
         }
 
         public virtual bool BlockHasAttribs(int hBlock)
@@ -38,8 +37,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("BlockHasAttribs", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.BlockHasAttribs(hBlock);
-            return pRetVal;
+            return this.ocx.BlockHasAttribs(hBlock);
         }
 
         public virtual int BlockGetAttrib(int hBlock, string szTag)
@@ -48,8 +46,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("BlockGetAttrib", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.BlockGetAttrib(hBlock, szTag);
-            return pRetVal;
+            return this.ocx.BlockGetAttrib(hBlock, szTag);
         }
 
         public virtual bool InsBlockHasAttribs(int hEnt)
@@ -58,8 +55,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("InsBlockHasAttribs", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.InsBlockHasAttribs(hEnt);
-            return pRetVal;
+            return this.ocx.InsBlockHasAttribs(hEnt);
         }
 
         /// <summary>
@@ -72,8 +68,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("InsBlockGetFirstAtt", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.InsBlockGetFirstAtt(hEnt);
-            return pRetVal;
+            return this.ocx.InsBlockGetFirstAtt(hEnt);
         }
 
         /// <summary>
@@ -86,8 +81,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("InsBlockGetNextAtt", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.InsBlockGetNextAtt(hEnt, hAtt);
-            return pRetVal;
+            return this.ocx.InsBlockGetNextAtt(hEnt, hAtt);
         }
 
         public virtual int AttGetStyleID(int hEnt)
@@ -96,8 +90,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AttGetStyleID", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.AttGetStyleID(hEnt);
-            return pRetVal;
+            return this.ocx.AttGetStyleID(hEnt);
         }
 
         public virtual void AttPutStyleID(int hEnt, int iD)
@@ -133,8 +126,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AttGetTag", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string pRetVal = this.ocx.AttGetTag(hEnt);
-            return pRetVal;
+            return this.ocx.AttGetTag(hEnt);
         }
 
         public virtual void AttPutTag(int hEnt, string szTag)
@@ -152,8 +144,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AttGetPrompt", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string pRetVal = this.ocx.AttGetPrompt(hEnt);
-            return pRetVal;
+            return this.ocx.AttGetPrompt(hEnt);
         }
 
         public virtual void AttPutPrompt(int hEnt, string szPrompt)
@@ -171,8 +162,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AttGetDefValue", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string pRetVal = this.ocx.AttGetDefValue(hEnt);
-            return pRetVal;
+            return this.ocx.AttGetDefValue(hEnt);
         }
 
         public virtual void AttPutDefValue(int hEnt, string szDefValue)
@@ -190,8 +180,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AttGetValue", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string pRetVal = this.ocx.AttGetValue(hEnt);
-            return pRetVal;
+            return this.ocx.AttGetValue(hEnt);
         }
 
         public virtual void AttPutValue(int hEnt, string szValue)
@@ -209,10 +198,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AttGetAngle", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            // The explicit cast turns whatever numeric type the interop interface returns into
-            // double. The getters for height, width and oblique below use the same pattern.
-            double pRetVal = ((double)(this.ocx.AttGetAngle(hEnt)));
-            return pRetVal;
+            return this.ocx.AttGetAngle(hEnt);
         }
 
         public virtual void AttPutAngle(int hEnt, double angle)
@@ -230,8 +216,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AttGetHeight", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double pRetVal = ((double)(this.ocx.AttGetHeight(hEnt)));
-            return pRetVal;
+            return this.ocx.AttGetHeight(hEnt);
         }
 
         public virtual void AttPutHeight(int hEnt, double height)
@@ -249,8 +234,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AttGetWidth", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double pRetVal = ((double)(this.ocx.AttGetWidth(hEnt)));
-            return pRetVal;
+            return this.ocx.AttGetWidth(hEnt);
         }
 
         public virtual void AttPutWidth(int hEnt, double width)
@@ -268,8 +252,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AttGetOblique", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double pRetVal = ((double)(this.ocx.AttGetOblique(hEnt)));
-            return pRetVal;
+            return this.ocx.AttGetOblique(hEnt);
         }
 
         public virtual void AttPutOblique(int hEnt, double angle)
@@ -287,8 +270,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AttGetAlign", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.AttGetAlign(hEnt);
-            return pRetVal;
+            return this.ocx.AttGetAlign(hEnt);
         }
 
         public virtual void AttPutAlign(int hEnt, int align)
@@ -306,8 +288,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AttGetBackward", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.AttGetBackward(hEnt);
-            return pRetVal;
+            return this.ocx.AttGetBackward(hEnt);
         }
 
         /// <summary>
@@ -320,8 +301,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("SetParam", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.SetParam(param, value);
-            return pRetVal;
+            return this.ocx.SetParam(param, value);
         }
 
         public virtual int GetParam(int param)
@@ -330,8 +310,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetParam", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.GetParam(param);
-            return pRetVal;
+            return this.ocx.GetParam(param);
         }
 
         /// <summary>
@@ -343,8 +322,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("Engrave", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.Engrave(bSelected, szBlockName, step, angle);
-            return pRetVal;
+            return this.ocx.Engrave(bSelected, szBlockName, step, angle);
         }
 
         public virtual bool EntityGetSelected(int hEnt)
@@ -353,8 +331,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("EntityGetSelected", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.EntityGetSelected(hEnt);
-            return pRetVal;
+            return this.ocx.EntityGetSelected(hEnt);
         }
 
         public virtual int EntityGetBordColor(int hEnt)
@@ -363,8 +340,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("EntityGetBordColor", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.EntityGetBordColor(hEnt);
-            return pRetVal;
+            return this.ocx.EntityGetBordColor(hEnt);
         }
 
         public virtual void EntityPutBordColor(int hEnt, int color)
@@ -382,8 +358,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("Execute2", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.Execute2(command);
-            return pRetVal;
+            return this.ocx.Execute2(command);
         }
 
         /// <summary>
@@ -396,8 +371,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetEntityByPointIn", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.GetEntityByPointIn(xdisp, ydisp);
-            return pRetVal;
+            return this.ocx.GetEntityByPointIn(xdisp, ydisp);
         }
 
         /// <summary>
@@ -410,8 +384,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("SetPlineMark", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.SetPlineMark(iD, hEnt, start, len, color, width, bBlink);
-            return pRetVal;
+            return this.ocx.SetPlineMark(iD, hEnt, start, len, color, width, bBlink);
         }
 
         /// <summary>
@@ -428,8 +401,7 @@ namespace AxVECAD_OCXLib
             }
             // Any failure to create the custom entity is reported only through the returned value,
             // which is passed back unchanged. This wrapper adds no check of its own.
-            int pRetVal = this.ocx.AddCustom(custType, ref pData, nBytes);
-            return pRetVal;
+            return this.ocx.AddCustom(custType, ref pData, nBytes);
         }
 
         public virtual int CustomGetType(int hEnt)
@@ -438,8 +410,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("CustomGetType", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.CustomGetType(hEnt);
-            return pRetVal;
+            return this.ocx.CustomGetType(hEnt);
         }
 
         /// <summary>
@@ -478,8 +449,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("CustomGetSize", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.CustomGetSize(hEnt);
-            return pRetVal;
+            return this.ocx.CustomGetSize(hEnt);
         }
 
         /// <summary>
@@ -492,8 +462,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AddCustProp", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.AddCustProp(idProp, szName, szValue, valType);
-            return pRetVal;
+            return this.ocx.AddCustProp(idProp, szName, szValue, valType);
         }
 
         public virtual bool SetCustProp(int idProp, string szValue)
@@ -502,8 +471,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("SetCustProp", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.SetCustProp(idProp, szValue);
-            return pRetVal;
+            return this.ocx.SetCustProp(idProp, szValue);
         }
 
         /// <summary>
@@ -515,8 +483,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("SetCustPropMode", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.SetCustPropMode(idProp, bReadOnly);
-            return pRetVal;
+            return this.ocx.SetCustPropMode(idProp, bReadOnly);
         }
 
         /// <summary>
@@ -600,8 +567,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("AddCmd", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.AddCmd(iD, szCmdName, szAlias, hCursor, bNeedSel);
-            return pRetVal;
+            return this.ocx.AddCmd(iD, szCmdName, szAlias, hCursor, bNeedSel);
         }
 
         /// <summary>
@@ -636,8 +602,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("CmdGetSize", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.CmdGetSize(iD);
-            return pRetVal;
+            return this.ocx.CmdGetSize(iD);
         }
 
         /// <summary>
@@ -659,8 +624,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("CmdGetStep", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.CmdGetStep(iD);
-            return pRetVal;
+            return this.ocx.CmdGetStep(iD);
         }
 
         /// <summary>
@@ -691,8 +655,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetVBString", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string pRetVal = this.ocx.GetVBString(value);
-            return pRetVal;
+            return this.ocx.GetVBString(value);
         }
 
         /// <summary>
@@ -727,8 +690,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("MagGetShow", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.MagGetShow();
-            return pRetVal;
+            return this.ocx.MagGetShow();
         }
 
         public virtual void MagPutSize(int size)
@@ -746,8 +708,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("MagGetSize", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.MagGetSize();
-            return pRetVal;
+            return this.ocx.MagGetSize();
         }
 
         public virtual void MagPutScale(int scal)
@@ -765,8 +726,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("MagGetScale", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.MagGetScale();
-            return pRetVal;
+            return this.ocx.MagGetScale();
         }
 
         public virtual void MagPutPos(int pos)
@@ -784,8 +744,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("MagGetPos", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.MagGetPos();
-            return pRetVal;
+            return this.ocx.MagGetPos();
         }
 
         /// <summary>
@@ -807,8 +766,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("GridGetColor", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.GridGetColor(bBold);
-            return pRetVal;
+            return this.ocx.GridGetColor(bBold);
         }
 
         /// <summary>
@@ -829,8 +787,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("GridGetType", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.GridGetType(bBold);
-            return pRetVal;
+            return this.ocx.GridGetType(bBold);
         }
 
         public virtual void GridPutLevel(int level)
@@ -848,8 +805,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("GridGetLevel", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.GridGetLevel();
-            return pRetVal;
+            return this.ocx.GridGetLevel();
         }
 
         public virtual void SetCurColor(int color)
@@ -867,8 +823,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetCurColor", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.GetCurColor();
-            return pRetVal;
+            return this.ocx.GetCurColor();
         }
 
         public virtual void SetCurLweight(int lweight)
@@ -886,8 +841,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetCurLweight", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.GetCurLweight();
-            return pRetVal;
+            return this.ocx.GetCurLweight();
         }
 
         /// <summary>
@@ -899,8 +853,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("SetColor", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.SetColor(iColor, colorRGB);
-            return pRetVal;
+            return this.ocx.SetColor(iColor, colorRGB);
         }
 
         public virtual int GetColor(int iColor)
@@ -909,8 +862,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetColor", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.GetColor(iColor);
-            return pRetVal;
+            return this.ocx.GetColor(iColor);
         }
 
         /// <summary>
@@ -923,8 +875,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("SeekColor", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.SeekColor(colorRGB);
-            return pRetVal;
+            return this.ocx.SeekColor(colorRGB);
         }
 
         /// <summary>
@@ -937,8 +888,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("LoadColors", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.LoadColors(szFileName);
-            return pRetVal;
+            return this.ocx.LoadColors(szFileName);
         }
 
         /// <summary>
@@ -950,8 +900,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("SaveColors", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.SaveColors(szFileName);
-            return pRetVal;
+            return this.ocx.SaveColors(szFileName);
         }
 
         /// <summary>
@@ -964,8 +913,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetFirstEntity", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.GetFirstEntity();
-            return pRetVal;
+            return this.ocx.GetFirstEntity();
         }
 
         /// <summary>
@@ -978,8 +926,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetNextEntity", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int pRetVal = this.ocx.GetNextEntity(hEnt);
-            return pRetVal;
+            return this.ocx.GetNextEntity(hEnt);
         }
 
         /// <summary>
@@ -992,8 +939,7 @@ namespace AxVECAD_OCXLib
             {
                 throw new AxHost.InvalidActiveXStateException("EntityExplode", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool pRetVal = this.ocx.EntityExplode(hEnt, ref pnOutEnts, ref pFirstID);
-            return pRetVal;
+            return this.ocx.EntityExplode(hEnt, ref pnOutEnts, ref pFirstID);
         }
 
         /// <summary>
