@@ -39,7 +39,7 @@ Partial Class frmMain
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator
         Me.ExitToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.SetupToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.EdToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SetupParameterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.GenerateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.GcodeFromDXFToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator
@@ -59,11 +59,11 @@ Partial Class frmMain
         Me.TileVerticalToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.NotesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CreateNotesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ContentsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SearchForHelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator
-        Me.AboutToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog
         Me.StatusStrip1.SuspendLayout()
@@ -122,7 +122,7 @@ Partial Class frmMain
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.SetupToolStripMenuItem, Me.GenerateToolStripMenuItem, Me.DXFToolsToolStripMenuItem, Me.SimulateGcodeToolStripMenuItem, Me.WindowsToolStripMenuItem, Me.NotesToolStripMenuItem, Me.AboutToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.SetupToolStripMenuItem, Me.GenerateToolStripMenuItem, Me.DXFToolsToolStripMenuItem, Me.SimulateGcodeToolStripMenuItem, Me.WindowsToolStripMenuItem, Me.NotesToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(824, 24)
@@ -183,16 +183,16 @@ Partial Class frmMain
         '
         'SetupToolStripMenuItem
         '
-        Me.SetupToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EdToolStripMenuItem})
+        Me.SetupToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetupParameterToolStripMenuItem})
         Me.SetupToolStripMenuItem.Name = "SetupToolStripMenuItem"
         Me.SetupToolStripMenuItem.Size = New System.Drawing.Size(47, 20)
         Me.SetupToolStripMenuItem.Text = "Setup"
         '
-        'EdToolStripMenuItem
+        'SetupParameterToolStripMenuItem
         '
-        Me.EdToolStripMenuItem.Name = "EdToolStripMenuItem"
-        Me.EdToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
-        Me.EdToolStripMenuItem.Text = "Setup Parameter"
+        Me.SetupParameterToolStripMenuItem.Name = "SetupParameterToolStripMenuItem"
+        Me.SetupParameterToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
+        Me.SetupParameterToolStripMenuItem.Text = "Setup Parameter"
         '
         'GenerateToolStripMenuItem
         '
@@ -313,12 +313,12 @@ Partial Class frmMain
         Me.CreateNotesToolStripMenuItem.Size = New System.Drawing.Size(138, 22)
         Me.CreateNotesToolStripMenuItem.Text = "Create Notes"
         '
-        'AboutToolStripMenuItem
+        'HelpToolStripMenuItem
         '
-        Me.AboutToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContentsToolStripMenuItem, Me.SearchForHelpToolStripMenuItem, Me.ToolStripSeparator7, Me.AboutToolStripMenuItem1})
-        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
-        Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(40, 20)
-        Me.AboutToolStripMenuItem.Text = "Help"
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ContentsToolStripMenuItem, Me.SearchForHelpToolStripMenuItem, Me.ToolStripSeparator7, Me.AboutToolStripMenuItem})
+        Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
+        Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(40, 20)
+        Me.HelpToolStripMenuItem.Text = "Help"
         '
         'ContentsToolStripMenuItem
         '
@@ -337,11 +337,11 @@ Partial Class frmMain
         Me.ToolStripSeparator7.Name = "ToolStripSeparator7"
         Me.ToolStripSeparator7.Size = New System.Drawing.Size(145, 6)
         '
-        'AboutToolStripMenuItem1
+        'AboutToolStripMenuItem
         '
-        Me.AboutToolStripMenuItem1.Name = "AboutToolStripMenuItem1"
-        Me.AboutToolStripMenuItem1.Size = New System.Drawing.Size(148, 22)
-        Me.AboutToolStripMenuItem1.Text = "About"
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.AboutToolStripMenuItem.Text = "About"
         '
         'OpenFileDialog1
         '
@@ -374,7 +374,7 @@ Partial Class frmMain
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GenerateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -387,7 +387,7 @@ Partial Class frmMain
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GcodeFromDXFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EdToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetupParameterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DXFToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenDXFDrawingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveAsDXFDrawingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -400,7 +400,7 @@ Partial Class frmMain
     Friend WithEvents ContentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SearchForHelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents AboutToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CreateNotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DXFDrawingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -26,11 +26,11 @@ ErrorHandler:
         Register.Close()
     End Sub
 
-    Private Sub EdToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EdToolStripMenuItem.Click
+    Private Sub SetupParameterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetupParameterToolStripMenuItem.Click
         Setup.Show()
     End Sub
 
-    Private Sub AboutToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem1.Click
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         frmAbout.Show()
     End Sub
 

@@ -24,13 +24,13 @@ Public Class SetupTests
 
     ''' <summary>Opens a new setup window from the Setup menu, which loads settings.txt, as at the next start.</summary>
     Private Shared Sub Reopen()
-        Program.Click(MyProject.Forms.frmMain.EdToolStripMenuItem)
+        Program.Click(MyProject.Forms.frmMain.SetupParameterToolStripMenuItem)
         Program.WaitFor(Function() MyProject.Forms.Setup.Visible)
     End Sub
 
     <Fact>
     Public Sub DoneWritesSettingsShowsUnitsAndTheNextStartReadsThem()
-        Program.Click(MyProject.Forms.frmMain.EdToolStripMenuItem)
+        Program.Click(MyProject.Forms.frmMain.SetupParameterToolStripMenuItem)
         Dim Setup = MyProject.Forms.Setup
         Assert.True(Setup.Visible)
         Program.Click(Setup.MM_RB)

@@ -74,7 +74,7 @@ Public Class WindowTests
 
     <Fact>
     Public Sub AboutShowsTheVersion()
-        Program.Click(MyProject.Forms.frmMain.AboutToolStripMenuItem1)
+        Program.Click(MyProject.Forms.frmMain.AboutToolStripMenuItem)
         Dim about = MyProject.Forms.frmAbout
         Assert.True(about.Visible)
         Assert.Equal(CurrentVersion, about.LabelVersion.Text)
@@ -87,7 +87,7 @@ Public Class WindowTests
     Public Sub CascadeAndTileArrangeTheWindows()
         Dim main = MyProject.Forms.frmMain
         Program.Click(main.CreateNotesToolStripMenuItem)
-        Program.Click(main.EdToolStripMenuItem)
+        Program.Click(main.SetupParameterToolStripMenuItem)
         Dim a As Form = MyProject.Forms.Notes, b As Form = MyProject.Forms.Setup
         Try
             Program.Click(main.CascadeToolStripMenuItem)
