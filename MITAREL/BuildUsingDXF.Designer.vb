@@ -63,12 +63,12 @@ Partial Class BuildUsingDXF
         Me.mnuVecad1Zoom = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ZoomExtentsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ZoomWindowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ZoomToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ZoomPreviousToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ZoomRealTimeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me._TabStrip1_Tab2 = New System.Windows.Forms.TabPage
         Me.mnuVecad2Zoom = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ZoomExtentsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ZoomPreviousToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ZoomPreviousToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ZoomWindowToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ZoomRealTimeToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
@@ -648,7 +648,7 @@ Partial Class BuildUsingDXF
         '
         'mnuVecad1Zoom
         '
-        Me.mnuVecad1Zoom.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomExtentsToolStripMenuItem, Me.ZoomWindowToolStripMenuItem, Me.ZoomToolStripMenuItem, Me.ZoomRealTimeToolStripMenuItem})
+        Me.mnuVecad1Zoom.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomExtentsToolStripMenuItem, Me.ZoomWindowToolStripMenuItem, Me.ZoomPreviousToolStripMenuItem, Me.ZoomRealTimeToolStripMenuItem})
         Me.mnuVecad1Zoom.Name = "mnuVecad1Zoom"
         Me.mnuVecad1Zoom.Size = New System.Drawing.Size(150, 92)
         '
@@ -664,11 +664,11 @@ Partial Class BuildUsingDXF
         Me.ZoomWindowToolStripMenuItem.Size = New System.Drawing.Size(149, 22)
         Me.ZoomWindowToolStripMenuItem.Text = "Zoom Window"
         '
-        'ZoomToolStripMenuItem
+        'ZoomPreviousToolStripMenuItem
         '
-        Me.ZoomToolStripMenuItem.Name = "ZoomToolStripMenuItem"
-        Me.ZoomToolStripMenuItem.Size = New System.Drawing.Size(149, 22)
-        Me.ZoomToolStripMenuItem.Text = " Zoom Previous"
+        Me.ZoomPreviousToolStripMenuItem.Name = "ZoomPreviousToolStripMenuItem"
+        Me.ZoomPreviousToolStripMenuItem.Size = New System.Drawing.Size(149, 22)
+        Me.ZoomPreviousToolStripMenuItem.Text = " Zoom Previous"
         '
         'ZoomRealTimeToolStripMenuItem
         '
@@ -687,7 +687,7 @@ Partial Class BuildUsingDXF
         '
         'mnuVecad2Zoom
         '
-        Me.mnuVecad2Zoom.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomExtentsToolStripMenuItem1, Me.ZoomPreviousToolStripMenuItem, Me.ZoomWindowToolStripMenuItem1, Me.ZoomRealTimeToolStripMenuItem1})
+        Me.mnuVecad2Zoom.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomExtentsToolStripMenuItem1, Me.ZoomPreviousToolStripMenuItem1, Me.ZoomWindowToolStripMenuItem1, Me.ZoomRealTimeToolStripMenuItem1})
         Me.mnuVecad2Zoom.Name = "mnuVecad2Zoom"
         Me.mnuVecad2Zoom.Size = New System.Drawing.Size(150, 92)
         '
@@ -697,11 +697,11 @@ Partial Class BuildUsingDXF
         Me.ZoomExtentsToolStripMenuItem1.Size = New System.Drawing.Size(149, 22)
         Me.ZoomExtentsToolStripMenuItem1.Text = "Zoom Extents"
         '
-        'ZoomPreviousToolStripMenuItem
+        'ZoomPreviousToolStripMenuItem1
         '
-        Me.ZoomPreviousToolStripMenuItem.Name = "ZoomPreviousToolStripMenuItem"
-        Me.ZoomPreviousToolStripMenuItem.Size = New System.Drawing.Size(149, 22)
-        Me.ZoomPreviousToolStripMenuItem.Text = "Zoom Previous"
+        Me.ZoomPreviousToolStripMenuItem1.Name = "ZoomPreviousToolStripMenuItem1"
+        Me.ZoomPreviousToolStripMenuItem1.Size = New System.Drawing.Size(149, 22)
+        Me.ZoomPreviousToolStripMenuItem1.Text = "Zoom Previous"
         '
         'ZoomWindowToolStripMenuItem1
         '
@@ -804,11 +804,11 @@ Partial Class BuildUsingDXF
     Friend WithEvents mnuVecad1Zoom As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents ZoomExtentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ZoomWindowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ZoomToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomPreviousToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ZoomRealTimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuVecad2Zoom As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents ZoomExtentsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ZoomPreviousToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomPreviousToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ZoomWindowToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ZoomRealTimeToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents G_code As System.Windows.Forms.GroupBox

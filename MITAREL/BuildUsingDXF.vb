@@ -1172,7 +1172,7 @@ PROC_ERR:
         Vecad1.Execute(106)
     End Sub
 
-    Private Sub ZoomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZoomToolStripMenuItem.Click
+    Private Sub ZoomPreviousToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZoomPreviousToolStripMenuItem.Click
         ' 105 is the same command that Vecad2's Zoom Previous item runs.
         Vecad1.Execute(105)
     End Sub
@@ -1189,7 +1189,7 @@ PROC_ERR:
         Vecad2.Execute(106)
     End Sub
 
-    Private Sub ZoomToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZoomPreviousToolStripMenuItem.Click
+    Private Sub ZoomPreviousToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZoomPreviousToolStripMenuItem1.Click
         Vecad2.Execute(105)
     End Sub
 

@@ -39,7 +39,7 @@ Partial Class TaperCalculator
 	Public WithEvents Label1 As System.Windows.Forms.Label
 	Friend WithEvents mnuTaper As System.Windows.Forms.ContextMenuStrip
 	Friend WithEvents ZoomExtentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-	Friend WithEvents ZooomWindowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents ZoomWindowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 	Friend WithEvents ZoomPreviousToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 	Friend WithEvents ZoomRealtimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 	Friend WithEvents TaperInfo As System.Windows.Forms.GroupBox
@@ -123,7 +123,7 @@ Partial Class TaperCalculator
         Me.Label1 = New System.Windows.Forms.Label
         Me.mnuTaper = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ZoomExtentsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ZooomWindowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ZoomWindowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ZoomPreviousToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ZoomRealtimeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
@@ -687,7 +687,7 @@ Partial Class TaperCalculator
         '
         'mnuTaper
         '
-        Me.mnuTaper.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomExtentsToolStripMenuItem, Me.ZooomWindowToolStripMenuItem, Me.ZoomPreviousToolStripMenuItem, Me.ZoomRealtimeToolStripMenuItem, Me.ToolStripSeparator1, Me.MeasureDistanceToolStripMenuItem})
+        Me.mnuTaper.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ZoomExtentsToolStripMenuItem, Me.ZoomWindowToolStripMenuItem, Me.ZoomPreviousToolStripMenuItem, Me.ZoomRealtimeToolStripMenuItem, Me.ToolStripSeparator1, Me.MeasureDistanceToolStripMenuItem})
         Me.mnuTaper.Name = "mnuTaper"
         Me.mnuTaper.Size = New System.Drawing.Size(160, 120)
         '
@@ -697,11 +697,11 @@ Partial Class TaperCalculator
         Me.ZoomExtentsToolStripMenuItem.Size = New System.Drawing.Size(159, 22)
         Me.ZoomExtentsToolStripMenuItem.Text = "Zoom Extents"
         '
-        'ZooomWindowToolStripMenuItem
+        'ZoomWindowToolStripMenuItem
         '
-        Me.ZooomWindowToolStripMenuItem.Name = "ZooomWindowToolStripMenuItem"
-        Me.ZooomWindowToolStripMenuItem.Size = New System.Drawing.Size(159, 22)
-        Me.ZooomWindowToolStripMenuItem.Text = "Zooom Window"
+        Me.ZoomWindowToolStripMenuItem.Name = "ZoomWindowToolStripMenuItem"
+        Me.ZoomWindowToolStripMenuItem.Size = New System.Drawing.Size(159, 22)
+        Me.ZoomWindowToolStripMenuItem.Text = "Zooom Window"
         '
         'ZoomPreviousToolStripMenuItem
         '
