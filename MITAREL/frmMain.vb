@@ -160,8 +160,8 @@ ErrorHandler:
     Private Sub LoadProfileGcodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadProfileGcodeToolStripMenuItem.Click
 
 
-        Dim Dummy As String = ""
-        Dim Dummy2 As String = ""
+        Dim Filename As String = ""
+        Dim NumberText As String = ""
         TotalFileEntries = 0
         Dim Finished As Boolean = False
 
@@ -207,20 +207,20 @@ ErrorHandler:
         Input(1, BuildType)
         Input(1, Filename1)
         Input(1, Filename2)
-        Input(1, Dummy2)
+        Input(1, NumberText)
         ' Val returns 0 for text that does not start with a number, so a bad numeric field becomes
         ' 0 and does not raise an error.
-        X1Y1Size_value = Val(Dummy2)
-        Input(1, Dummy2)
-        X2Y2Size_value = Val(Dummy2)
-        Input(1, Dummy2)
-        X1Y1Scale_value = Val(Dummy2)
-        Input(1, Dummy2)
-        X2Y2Scale_value = Val(Dummy2)
-        Input(1, Dummy2)
-        X1Offset_value = Val(Dummy2)
-        Input(1, Dummy2)
-        X2Offset_value = Val(Dummy2)
+        X1Y1Size_value = Val(NumberText)
+        Input(1, NumberText)
+        X2Y2Size_value = Val(NumberText)
+        Input(1, NumberText)
+        X1Y1Scale_value = Val(NumberText)
+        Input(1, NumberText)
+        X2Y2Scale_value = Val(NumberText)
+        Input(1, NumberText)
+        X1Offset_value = Val(NumberText)
+        Input(1, NumberText)
+        X2Offset_value = Val(NumberText)
         Input(1, DelayCount)
 
         ' Validation runs only after the whole header has been read. The file is closed before
@@ -271,10 +271,10 @@ ErrorHandler:
         End If
 
         'OPEN G-CODE FILE NAME
-        Dummy = Strings.Left(OpenFW1FileName, OpenFW1FileName.Length - 4)
+        Filename = Strings.Left(OpenFW1FileName, OpenFW1FileName.Length - 4)
 
         With Me.OpenFileDialog1
-            .FileName = Dummy
+            .FileName = Filename
             .DefaultExt = "tap"
             .Title = "Open G-code file"
             .Filter = "G-code (*.tap)|*.tap|All (*.*)|*.*"
@@ -292,7 +292,7 @@ ErrorHandler:
         End With
 
         FileOpen(1, G_codefilename, OpenMode.Input)
-        Dim Dummy3 As String = Nothing
+        Dim GcodeLine As String = Nothing
 
         ' A "dat" profile never shows BuildUsingDXF above, so the form is shown here before its
         ' list box is filled.
@@ -303,8 +303,8 @@ ErrorHandler:
         ' Input splits on commas and strips quotes, so each list item is one field and not
         ' necessarily one line of the file.
         Do While Not EOF(1)
-            Input(1, Dummy3)
-            BuildUsingDXF.Gcode_listbox.Items.Add(Dummy3)
+            Input(1, GcodeLine)
+            BuildUsingDXF.Gcode_listbox.Items.Add(GcodeLine)
         Loop
         ' FileClose with no argument closes every file opened with FileOpen.
         FileClose()
