@@ -4,26 +4,13 @@ Option Explicit On
 Friend Class Setup
     Inherits System.Windows.Forms.Form
 
-    Dim AA As String = ""
-    Dim AB As String = ""
-    Dim AC As String = ""
-    Dim AD As String = ""
-    Dim AE As String = ""
+    Dim A_x1 As String = ""
+    Dim A_y1 As String = ""
+    Dim A_x2 As String = ""
+    Dim A_y2 As String = ""
+    Dim A_speed As String = ""
     Dim A_units As String = ""
     Dim A_kerf As String = ""
-
-    Dim A As Integer
-    Dim T As Integer
-    Dim b As Byte
-    Dim C As Byte, D As Byte, E As Byte, F As Byte, G As Byte
-    Dim H As String = "", I As String = "", J As String = "", K As String = "", L As String = "", M As String = "", N As String = "", O As String = "", P As String = "", Q As String = "", R As String = "", S As String = ""
-    Dim U As String = ""
-    Dim V As Integer
-    Dim W As String = ""
-    Dim X As Integer
-    Dim Y As String = ""
-    Dim TestString As String = ""
-    Dim InBuff As String = ""
 
     Public Sub New()
         MyBase.New()
@@ -75,7 +62,6 @@ Friend Class Setup
 #Region "Window Code"
     Private Sub Setup_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Cancel As Integer = IIf(eventArgs.Cancel, 1, 0)
-        Dim UnloadMode As Integer = eventArgs.CloseReason
 
         ' Closing the window by its title bar runs the same save as the Done button, so the
         ' settings file and status bar always get the current choices.
@@ -90,19 +76,19 @@ Friend Class Setup
 
         On Error GoTo ErrHandler
 
-        AA = X1_letter.Text
-        AB = Y1_letter.Text
-        AC = X2_letter.Text
-        AD = Y2_letter.Text
-        AE = Initial_Speed.Text
+        A_x1 = X1_letter.Text
+        A_y1 = Y1_letter.Text
+        A_x2 = X2_letter.Text
+        A_y2 = Y2_letter.Text
+        A_speed = Initial_Speed.Text
         A_units = Units_Value
         A_kerf = Kerf_Value
 
-        X1_Axis = AA
-        Y1_Axis = AB
-        X2_Axis = AC
-        Y2_Axis = AD
-        Start_Speed = AE
+        X1_Axis = A_x1
+        Y1_Axis = A_y1
+        X2_Axis = A_x2
+        Y2_Axis = A_y2
+        Start_Speed = A_speed
 
         If Units_Value = "G20" Then frmMain.ToolStripStatusLabel1.Text = "FoamWorks 4.0 - Inch Mode "
         If Units_Value = "G21" Then frmMain.ToolStripStatusLabel1.Text = "FoamWorks 4.0 - Millimeter Mode "
@@ -110,7 +96,7 @@ Friend Class Setup
         FileOpen(1, My.Application.Info.DirectoryPath & "\settings.txt", OpenMode.Output)
         ' Writes seven comma-separated fields in a fixed order. Setup_Load reads them back in that
         ' same order, so both lists must change together.
-        WriteLine(1, AA, AB, AC, AD, AE, A_units, A_kerf)
+        WriteLine(1, A_x1, A_y1, A_x2, A_y2, A_speed, A_units, A_kerf)
         FileClose(1)
 
         ' Hide keeps the form alive for DefInstance. Disposing happens only when the window
@@ -178,20 +164,20 @@ ErrHandler:
         ' If the file is missing or has fewer than seven fields, the error handler runs and the
         ' controls keep their designer defaults.
         FileOpen(1, My.Application.Info.DirectoryPath & "\settings.txt", OpenMode.Input)
-        Input(1, AA)
-        Input(1, AB)
-        Input(1, AC)
-        Input(1, AD)
-        Input(1, AE)
+        Input(1, A_x1)
+        Input(1, A_y1)
+        Input(1, A_x2)
+        Input(1, A_y2)
+        Input(1, A_speed)
         Input(1, A_units)
         Input(1, A_kerf)
         FileClose(1)
 
-        X1_letter.Text = AA
-        Y1_letter.Text = AB
-        X2_letter.Text = AC
-        Y2_letter.Text = AD
-        Initial_Speed.Text = AE
+        X1_letter.Text = A_x1
+        Y1_letter.Text = A_y1
+        X2_letter.Text = A_x2
+        Y2_letter.Text = A_y2
+        Initial_Speed.Text = A_speed
         ' The value is kept even if it is not G40, G41 or G42. In that case no radio button is
         ' checked.
         Kerf_Value = A_kerf
@@ -215,11 +201,11 @@ ErrHandler:
             Kerf_Value = "G42"
         End If
 
-        X1_Axis = AA
-        Y1_Axis = AB
-        X2_Axis = AC
-        Y2_Axis = AD
-        Start_Speed = AE
+        X1_Axis = A_x1
+        Y1_Axis = A_y1
+        X2_Axis = A_x2
+        Y2_Axis = A_y2
+        Start_Speed = A_speed
 
         If Units_Value = "G20" Then frmMain.ToolStripStatusLabel1.Text = "FoamWorks 4.0 - Inch Mode "
         If Units_Value = "G21" Then frmMain.ToolStripStatusLabel1.Text = "FoamWorks 4.0 - Millimeter Mode "
