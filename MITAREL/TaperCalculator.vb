@@ -235,7 +235,7 @@ ErrHandler:
         Dim axisY As Double
         If (Units_Value = "G20") Then
             Vecad1.SetTextHeight(Xaxis.Text / 40)
-            axisY = XAxis_value + (0.041666666666666664 * XAxis_value)
+            axisY = XAxis_value + (1 / 24 * XAxis_value)
             Vecad1.SetCurLayerByName("Cutter")
             Vecad1.Purge(2)
             Vecad1.AddRectFill(-2.0, 0.0, 0.0, 2.0, XAxis_value, 5, -1)
@@ -250,13 +250,13 @@ ErrHandler:
         ' A Units_Value other than G20 or G21 gets the millimetre labels above but no towers.
         If (Units_Value = "G21") Then
             Vecad1.SetTextHeight(Xaxis.Text / 40)
-            axisY = XAxis_value + (0.041666666666666664 * XAxis_value)
+            axisY = XAxis_value + (1 / 24 * XAxis_value)
             Vecad1.SetCurLayerByName("Cutter")
             Vecad1.Purge(2)
             ' In millimetres the tower width scales with the axis: 1200 gives 50, from -50 to 0.
             ' Inches use a fixed 2.
-            Vecad1.AddRectFill(-(0.041666666666666664 * Xaxis.Text), 0.0, 0.0, (0.041666666666666664 * Xaxis.Text), XAxis_value, 5, -1)
-            Vecad1.AddRectFill(Distance_value, 0.0, 0.0, (0.041666666666666664 * Xaxis.Text), XAxis_value, 5, -1)
+            Vecad1.AddRectFill(-(1 / 24 * Xaxis.Text), 0.0, 0.0, (1 / 24 * Xaxis.Text), XAxis_value, 5, -1)
+            Vecad1.AddRectFill(Distance_value, 0.0, 0.0, (1 / 24 * Xaxis.Text), XAxis_value, 5, -1)
             Vecad1.AddText("X1 Axis", -2.0, axisY, 0)
             Vecad1.AddText("X2 Axis", Distance_value, axisY, 0)
             Vecad1.Update()
@@ -298,7 +298,6 @@ ErrHandler:
 	
 	Private Sub TaperCalculator_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		Dim Cancel As Integer = IIf(eventArgs.Cancel, 1, 0)
-		Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
         Call Close_Renamed_Click(Close_Renamed, New System.EventArgs())
         ' Cancel is written back with its original value, so hiding the form here does not stop
         ' the close.
@@ -370,8 +369,8 @@ ErrHandler:
         ' With X1 6 and X2 4 this gives 7 and 3, so the scales are 7/6 and 3/4.
         CalculatedX1_value = DesiredX1_value + FrontAddX + BackAddX
         CalculatedX2_value = DesiredX2_value - FrontSubX - BackSubX
-        X1Scale_value = Convert.ToDouble(CalculatedX1_value) / DesiredX1_value
-        X2Scale_value = Convert.ToDouble(CalculatedX2_value) / DesiredX2_value
+        X1Scale_value = CalculatedX1_value / DesiredX1_value
+        X2Scale_value = CalculatedX2_value / DesiredX2_value
         ' The format has no leading integer digit, so 0.75 shows as ".75" and 1.1666 shows as
         ' "1.167". Transfer copies these strings.
         X1Scale.Text = X1Scale_value.ToString("######.0##")
@@ -463,8 +462,8 @@ ErrHandler:
         ' distances, give 3 and 7, so the scales are 0.75 and about 1.167.
         CalculatedX1_value = DesiredX1_value - FrontAddX - BackAddX
         CalculatedX2_value = DesiredX2_value + FrontSubX + BackSubX
-        X1Scale_value = Convert.ToDouble(CalculatedX1_value) / DesiredX1_value
-        X2Scale_value = Convert.ToDouble(CalculatedX2_value) / DesiredX2_value
+        X1Scale_value = CalculatedX1_value / DesiredX1_value
+        X2Scale_value = CalculatedX2_value / DesiredX2_value
         X1Scale.Text = X1Scale_value.ToString("######.0##")
         X2Scale.Text = X2Scale_value.ToString("######.0##")
         CalculatedX1.Text = CalculatedX1_value.ToString("######.0##")
