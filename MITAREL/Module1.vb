@@ -154,9 +154,7 @@ Module Module1
             Ydelta = Y - yhold
         End If
 
-        Dim answer As Double = 0.0
-        answer = Math.Sqrt(((Xdelta * Xdelta) + (Ydelta * Ydelta)))
-        Return answer
+        Return Math.Sqrt(((Xdelta * Xdelta) + (Ydelta * Ydelta)))
     End Function
 
     ''' <summary>
