@@ -25,7 +25,7 @@ Partial Class TaperCalculator
 	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
 	Public WithEvents Command5 As System.Windows.Forms.Button
 	Public WithEvents Command4 As System.Windows.Forms.Button
-	Public WithEvents Close_Renamed As System.Windows.Forms.Button
+	Public WithEvents Done As System.Windows.Forms.Button
 	Public WithEvents Transfer As System.Windows.Forms.Button
 	Public WithEvents Command3 As System.Windows.Forms.Button
 	Public WithEvents Distance As System.Windows.Forms.TextBox
@@ -109,7 +109,7 @@ Partial Class TaperCalculator
         Me.Frame1 = New System.Windows.Forms.GroupBox
         Me.Command5 = New System.Windows.Forms.Button
         Me.Command4 = New System.Windows.Forms.Button
-        Me.Close_Renamed = New System.Windows.Forms.Button
+        Me.Done = New System.Windows.Forms.Button
         Me.Transfer = New System.Windows.Forms.Button
         Me.Command3 = New System.Windows.Forms.Button
         Me.Distance = New System.Windows.Forms.TextBox
@@ -463,7 +463,7 @@ Partial Class TaperCalculator
         Me.Frame1.BackColor = System.Drawing.SystemColors.Control
         Me.Frame1.Controls.Add(Me.Command5)
         Me.Frame1.Controls.Add(Me.Command4)
-        Me.Frame1.Controls.Add(Me.Close_Renamed)
+        Me.Frame1.Controls.Add(Me.Done)
         Me.Frame1.Controls.Add(Me.Transfer)
         Me.Frame1.Controls.Add(Me.Command3)
         Me.Frame1.Controls.Add(Me.Distance)
@@ -515,21 +515,21 @@ Partial Class TaperCalculator
         Me.Command4.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.Command4.UseVisualStyleBackColor = False
         '
-        'Close_Renamed
+        'Done
         '
-        Me.Close_Renamed.BackColor = System.Drawing.SystemColors.Control
-        Me.Close_Renamed.Cursor = System.Windows.Forms.Cursors.Default
-        Me.Close_Renamed.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Close_Renamed.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Close_Renamed.Location = New System.Drawing.Point(12, 156)
-        Me.Close_Renamed.Name = "Close_Renamed"
-        Me.Close_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Close_Renamed.Size = New System.Drawing.Size(77, 34)
-        Me.Close_Renamed.TabIndex = 11
-        Me.Close_Renamed.TabStop = False
-        Me.Close_Renamed.Text = "Done"
-        Me.Close_Renamed.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
-        Me.Close_Renamed.UseVisualStyleBackColor = False
+        Me.Done.BackColor = System.Drawing.SystemColors.Control
+        Me.Done.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Done.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Done.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Done.Location = New System.Drawing.Point(12, 156)
+        Me.Done.Name = "Done"
+        Me.Done.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Done.Size = New System.Drawing.Size(77, 34)
+        Me.Done.TabIndex = 11
+        Me.Done.TabStop = False
+        Me.Done.Text = "Done"
+        Me.Done.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.Done.UseVisualStyleBackColor = False
         '
         'Transfer
         '

@@ -100,7 +100,7 @@ ErrHandler:
         MessageBox.Show("Error encountered, Error Number " & CStr(Err.Number) & ", " & Err.Description & Chr(13).ToString & "Tapered Calculator, Calculate", Application.ProductName)
 	End Sub
 	
-	Private Sub Close_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Close_Renamed.Click
+	Private Sub Done_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Done.Click
         Me.Hide()
 	End Sub
 	
@@ -298,7 +298,7 @@ ErrHandler:
 	
 	Private Sub TaperCalculator_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		Dim Cancel As Integer = IIf(eventArgs.Cancel, 1, 0)
-        Call Close_Renamed_Click(Close_Renamed, New System.EventArgs())
+        Call Done_Click(Done, New System.EventArgs())
         ' Cancel is written back with its original value, so hiding the form here does not stop
         ' the close.
         eventArgs.Cancel = Cancel

@@ -51,7 +51,7 @@ Public Class TaperTests
             Assert.Equal(1, Count("Part"))
             Assert.Equal(2, Count("TaperInfo"))
             Assert.Equal(2, Count("Dimensions"))
-            Program.Click(Calc.Close_Renamed)
+            Program.Click(Calc.Done)
         End Using
         Assert.False(Calc.Visible)
     End Sub
@@ -79,7 +79,7 @@ Public Class TaperTests
             Assert.Equal(".75", Calc.X1Scale.Text)
             Assert.Equal("2.1", Calc.X2Scale.Text)
             Assert.Equal(1, Count("Part"))
-            Program.Click(Calc.Close_Renamed)
+            Program.Click(Calc.Done)
         End Using
     End Sub
 
@@ -133,7 +133,7 @@ Public Class TaperTests
         Finally
             IO.File.WriteAllText(file, saved)
             MITAREL.Module1.Units_Value = units
-            Program.Click(Calc.Close_Renamed)
+            Program.Click(Calc.Done)
         End Try
     End Sub
 
@@ -154,7 +154,7 @@ Public Class TaperTests
             Assert.Equal("-.65", build.X2Y2Scale.Text)
             Assert.Equal("0", build.X1Offset.Text)
             Assert.Equal("1", build.X2Offset.Text)
-            Program.Click(Calc.Close_Renamed)
+            Program.Click(Calc.Done)
             Program.Click(build.Done)
         End Using
         build.X1Y1Scale.Text = before(0)
