@@ -512,7 +512,7 @@ DoError:
 
     End Sub
 	
-	Private Sub Vecad1_MouseUpEvent1(ByVal sender As Object, ByVal e As AxVECAD_OCXLib._DVecadEvents_MouseUpEvent) Handles Vecad1.MouseUpEvent
+	Private Sub Vecad1_MouseUpEvent(ByVal sender As Object, ByVal e As AxVECAD_OCXLib._DVecadEvents_MouseUpEvent) Handles Vecad1.MouseUpEvent
 		If e.button = 2 Then
 			mnuDXFDelayTools.Show(Me, e.xwin, e.ywin)
 		End If
