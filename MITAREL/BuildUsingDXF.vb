@@ -327,8 +327,7 @@ PROC_ERR:
             Vecad1.LayerPutLock(DrawLayer(j), -1) 'lock all layers except for the "DelayLayer"
         Next
 
-        Dim z As Integer
-        z = Vecad1.SetCurLayerByName("DelayLayer")
+        Vecad1.SetCurLayerByName("DelayLayer")
 
         Vecad1.Update()
 
@@ -561,8 +560,7 @@ PROC_ERR:
         Next
 
 
-        Dim z As Integer
-        z = Vecad2.SetCurLayerByName("DelayLayer")
+        Vecad2.SetCurLayerByName("DelayLayer")
         Vecad2.Update()
 
         If steps1 <> 0 Then
